@@ -9,7 +9,7 @@ Partial Public Class iRadioMain
     Inherits System.Windows.Forms.Form
 
     Private WithEvents TabControl As System.Windows.Forms.TabControl
-    Private WithEvents StatusStrip As System.Windows.Forms.StatusStrip
+    Friend WithEvents StatusStrip As System.Windows.Forms.StatusStrip
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()

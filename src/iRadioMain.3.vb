@@ -201,6 +201,66 @@ Partial Public Class iRadioMain
         End Try
     End Function
 
+    ''' <summary>
+    ''' Appends every station of a station-list file, in file order, to the five gStation lists.
+    ''' Callers clear the lists first. Handled errors are reported in a message box.
+    ''' </summary>
+    Private Shared Sub ReadXml(ByVal filePath As String)
+        Try
+            Dim document As New XmlDocument()
+
+            document.XmlResolver = Nothing
+            document.Load(filePath)
+            For Each station As XmlNode In document.SelectNodes("/stationList/station")
+                gStationName.Add(station("name").InnerText)
+                gStationLocation.Add(station("location").InnerText)
+                gStationFormat.Add(station("format").InnerText)
+                gStationWebsite.Add(station("website").InnerText)
+                gStationUri.Add(station("uri").InnerText)
+            Next
+        Catch ex As FileNotFoundException
+            If My.Forms.iRadioMain.TopMost = True Then
+                My.Forms.iRadioMain.TopMost = False
+            End If
+            MessageBox.Show("指定的频道数据文件:" & vbCrLf _
+                            & filePath & vbCrLf _
+                            & "没有找到. 请恢复这个文件或重新安装本程序.",
+                            My.Application.Info.Title,
+                            MessageBoxButtons.OK,
+                            MessageBoxIcon.Error)
+        Catch ex As IOException
+            If My.Forms.iRadioMain.TopMost = True Then
+                My.Forms.iRadioMain.TopMost = False
+            End If
+            MessageBox.Show("读取这个频道文件发生错误""" _
+                            & Path.GetFileName(filePath) _
+                            & """." & vbCrLf _
+                            & "系统返回以下信息:" & vbCrLf _
+                            & ex.Message,
+                            My.Application.Info.Title,
+                            MessageBoxButtons.OK,
+                            MessageBoxIcon.Error)
+        Catch ex As ArgumentNullException
+            If My.Forms.iRadioMain.TopMost = True Then
+                My.Forms.iRadioMain.TopMost = False
+            End If
+            MessageBox.Show("一个Null异常发生在""ReadXml."" 系统返回如下信息:" & vbCrLf _
+                            & ex.Message,
+                            My.Application.Info.Title,
+                            MessageBoxButtons.OK,
+                            MessageBoxIcon.Error)
+        Catch ex As XmlException
+            If My.Forms.iRadioMain.TopMost = True Then
+                My.Forms.iRadioMain.TopMost = False
+            End If
+            MessageBox.Show("一个XML异常发生在""ReadXml."" 系统返回如下信息:" & vbCrLf _
+                & ex.Message,
+                My.Application.Info.Title,
+                MessageBoxButtons.OK,
+                MessageBoxIcon.Error)
+        End Try
+    End Sub
+
     Private Shared Sub SetStationListComment(ByVal filePath As String, ByVal comment As String)
         Try
             Dim document As New XmlDocument()
@@ -500,6 +560,13 @@ Partial Public Class iRadioMain
                             MessageBoxButtons.OK,
                             MessageBoxIcon.Error)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Adds the station just played to History.xml in the data folder.
+    ''' </summary>
+    Private Sub addHistoryList()
+        NewStation(gAppDataFolder & "\History.xml", mSelectedName, mSelectedLocation, mSelectedFormat, mSelectedWebsite, mSelectedUri)
     End Sub
 
     ''' <summary>

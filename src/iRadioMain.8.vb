@@ -425,6 +425,15 @@ Partial Public Class iRadioMain
         Next
     End Sub
 
+    ''' <summary>
+    ''' Hides the tooltip that RadioButtonsMouseEnter shows over a preset button.
+    ''' </summary>
+    Private Sub RemoveTooltip()
+        For Each ctrl As Control In Panel1.Controls
+            ToolTip1.Hide(ctrl)
+        Next
+    End Sub
+
     Private Sub rbtStation1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         ' Pressing shows blue. Release and leave both return the border to black rather than the
         ' orange hover colour, even while the pointer is still over the button.

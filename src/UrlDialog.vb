@@ -1,0 +1,7 @@
+Public Class UrlDialog
+
+    Private Sub UrlDialog_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ModuleBase.SetColor(Me, ModuleBase.Settings.Color)
+    End Sub
+
+End Class

@@ -1,0 +1,12 @@
+#!/usr/bin/env bash
+# Builds and starts the program with Mono, on the display or, where there is none, under xvfb-run.
+set -euo pipefail
+cd "$(dirname "$0")"
+dotnet build src/EvreRen.vbproj -nologo -v q
+export MONO_IOMAP=all PATH="$PWD/stubs/bin:$PATH"
+run=(mono src/bin/Debug/net48/EvreRen.exe)
+if [ -n "${DISPLAY:-}" ]; then
+    exec "${run[@]}"
+else
+    exec xvfb-run -a "${run[@]}"
+fi

@@ -1,0 +1,23 @@
+#!/usr/bin/env bash
+# Installs the Debian packages that are missing, builds, and runs the tests with Mono under Xvfb,
+# with a HOME of their own (Mono keeps user settings and its registry there).
+set -euo pipefail
+cd "$(dirname "$0")/.."
+packages="mono-devel libmono-system-windows-forms4.0-cil libgdiplus xvfb xauth fonts-wqy-zenhei"
+missing=$(for p in $packages; do dpkg -s "$p" >/dev/null 2>&1 || echo "$p"; done)
+if [ -n "$missing" ]; then
+    apt-get update
+    DEBIAN_FRONTEND=noninteractive apt-get install -y $missing
+fi
+dotnet build tests/EvreRen.Tests.vbproj -nologo
+out=tests/bin/Debug/net48
+home=$(mktemp -d)
+set +e
+HOME=$home MONO_IOMAP=all PATH="$PWD/stubs/bin:$PATH" \
+    xvfb-run -a mono "$out/xunit.console.exe" "$out/EvreRen.Tests.dll" -noappdomain -parallel none | tee "$home/result.txt"
+status=${PIPESTATUS[0]}
+set -e
+# xunit's summary is "Total: T, Errors: E, Failed: F, Skipped: S"; say it as passed and failed.
+read -r total errors failed skipped < <(grep -o 'Total: [0-9]*, Errors: [0-9]*, Failed: [0-9]*, Skipped: [0-9]*' "$home/result.txt" | tr -cs '0-9' ' ')
+echo "xunit: $((total - errors - failed - skipped)) passed, $((errors + failed)) failed, $skipped skipped"
+exit "$status"
