@@ -18,6 +18,6 @@ HOME=$home MONO_IOMAP=all PATH="$PWD/stubs/bin:$PATH" \
 status=${PIPESTATUS[0]}
 set -e
 # xunit's summary is "Total: T, Errors: E, Failed: F, Skipped: S"; say it as passed and failed.
-read -r total errors failed skipped < <(grep -o 'Total: [0-9]*, Errors: [0-9]*, Failed: [0-9]*, Skipped: [0-9]*' "$home/result.txt" | tr -cs '0-9' ' ')
-echo "xunit: $((total - errors - failed - skipped)) passed, $((errors + failed)) failed, $skipped skipped"
+set -- $(grep -o 'Total: [0-9]*, Errors: [0-9]*, Failed: [0-9]*, Skipped: [0-9]*' "$home/result.txt" | tr -cs '0-9' ' ')
+[ $# -eq 4 ] && echo "xunit: $(($1 - $2 - $3 - $4)) passed, $(($2 + $3)) failed, $4 skipped"
 exit "$status"
