@@ -3,6 +3,8 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 dotnet build src/EvreRen.vbproj -nologo -v q
+# Windows always has the Run key that "start with Windows" writes to; Mono's registry lacks it.
+mkdir -p "$HOME/.mono/registry/CurrentUser/software/microsoft/windows/currentversion/run"
 export MONO_IOMAP=all PATH="$PWD/stubs/bin:$PATH"
 run=(mono src/bin/Debug/net48/EvreRen.exe)
 if [ -n "${DISPLAY:-}" ]; then

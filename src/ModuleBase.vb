@@ -1,6 +1,9 @@
 Public Module ModuleBase
 
-    Friend gAppDataFolder As String = ("C:\Program Files\Valtator\iRadio")
+    ''' <summary>
+    ''' The station lists, favourites and history are kept beside the program.
+    ''' </summary>
+    Friend gAppDataFolder As String = My.Application.Info.DirectoryPath
 
     ''' <summary>
     ''' VB Collection indexes start at 1.
@@ -41,7 +44,7 @@ Public Module ModuleBase
         Friend Volume As Integer
         Friend XPosition As Integer
         Friend YPosition As Integer
-        Friend Opacity As Integer
+        Friend Opacity As Double
     End Structure
 
     ''' <summary>
@@ -122,9 +125,9 @@ Public Module ModuleBase
     End Function
 
     ''' <summary>
-    ''' Form.Opacity is a fraction from 0 to 1, and the integer is passed through unscaled.
+    ''' Form.Opacity is a fraction from 0 to 1, as the opacity menu items store it.
     ''' </summary>
-    Friend Sub SetOpacity(ByRef form As Form, ByVal Opacity As Integer)
+    Friend Sub SetOpacity(ByRef form As Form, ByVal Opacity As Double)
         form.Opacity = Val(Opacity)
 
     End Sub

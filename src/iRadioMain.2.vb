@@ -1928,6 +1928,7 @@ Partial Public Class iRadioMain
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MaximizeBox = False
         Me.Name = "iRadioMain"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "星光网络视听机"
         CType(Me.PictureBoxSize15, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PictureBoxSize2, System.ComponentModel.ISupportInitialize).EndInit()

@@ -51,6 +51,34 @@ Partial Public Class iRadioMain
       MessageBox.Show("初始化错误.系统返回如下信息:" & vbNewLine & vbNewLine & NullReference.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Try
   End Sub
+
+  ''' <summary>
+  ''' Copies the saved My.Settings, which are all strings, into ModuleBase.Settings, which the
+  ''' program reads everywhere, each converted to its field's type, and puts the window at its
+  ''' saved place.
+  ''' </summary>
+  Private Sub LoadSettings()
+    Settings.AutoPlay = CBool(My.Settings.AutoPlay)
+    Settings.Color = My.Settings.Color
+    Settings.DisplayCoverArt = CBool(My.Settings.DisplayCoverArt)
+    Settings.DisplaySplashScreen = CBool(My.Settings.DisplaySplashScreen)
+    Settings.DisplayVisualizations = CBool(My.Settings.DisplayVisualizations)
+    Settings.KeepOnTop = CBool(My.Settings.KeepOnTop)
+    Settings.LastButtonSelected = My.Settings.LastButtonSelected
+    Settings.RotateStationInfo = CBool(My.Settings.RotateStationInfo)
+    Settings.SelectedFolder = My.Settings.SelectedFolder
+    Settings.StartAsIcon = CBool(My.Settings.StartAsIcon)
+    Settings.StartWithWindows = CBool(My.Settings.StartWithWindows)
+    Settings.StationList = My.Settings.StationList
+    Settings.ToolTips = CBool(My.Settings.ToolTips)
+    Settings.Volume = CInt(My.Settings.Volume)
+    Settings.XPosition = CInt(My.Settings.XPosition)
+    Settings.YPosition = CInt(My.Settings.YPosition)
+    Settings.Opacity = Val(My.Settings.Opacity)
+    ' The window opens where it was saved; Shown then checks the place. Mono reports the place of
+    ' a window when it first appears, through Move, which would otherwise overwrite the saved one.
+    Location = New Point(Settings.XPosition, Settings.YPosition)
+  End Sub
 #End Region
 
 #Region " Clear Objects "
@@ -90,15 +118,15 @@ Partial Public Class iRadioMain
 
 #End Region
 
-  Private Sub btnMute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub btnMute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMute.Click
     Mute()
   End Sub
 
-  Private Sub btnPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub btnPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPlay.Click
     Play()
   End Sub
 
-  Private Sub btnStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub btnStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStop.Click
     Disconnect()
   End Sub
 
@@ -106,7 +134,7 @@ Partial Public Class iRadioMain
   ''' The toggle is saved at once, so the choice persists across restarts without a separate save
   ''' step.
   ''' </summary>
-  Private Sub mnuAutoPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub mnuAutoPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAutoPlay.Click
     If Settings.AutoPlay = True Then
       Settings.AutoPlay = False
       mnuAutoPlay.Image = Nothing
@@ -121,7 +149,7 @@ Partial Public Class iRadioMain
   ''' <summary>
   ''' CheckedChanged is raised when a button is unchecked as well as when it is checked.
   ''' </summary>
-  Private Sub rbtStation_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub rbtStation_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbtStation1.CheckedChanged, rbtStation2.CheckedChanged, rbtStation3.CheckedChanged, rbtStation4.CheckedChanged, rbtStation5.CheckedChanged, rbtStation6.CheckedChanged
     PlayRadioButton(Me)
   End Sub
 
@@ -130,7 +158,7 @@ Partial Public Class iRadioMain
   ''' Unchecking one clears nothing. Each cleared option raises its own CheckedChanged with Checked
   ''' False, so the handlers do not recurse.
   ''' </summary>
-  Private Sub rbLogout_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub rbLogout_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbLogout.CheckedChanged
     If rbLogout.Checked = True Then
       rbReboot.CheckState = CheckState.Unchecked
       rbShutdown.CheckState = CheckState.Unchecked
@@ -139,7 +167,7 @@ Partial Public Class iRadioMain
     End If
   End Sub
 
-  Private Sub rbReboot_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub rbReboot_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbReboot.CheckedChanged
     If rbReboot.Checked = True Then
       rbLogout.CheckState = CheckState.Unchecked
       rbShutdown.CheckState = CheckState.Unchecked
@@ -148,7 +176,7 @@ Partial Public Class iRadioMain
     End If
   End Sub
 
-  Private Sub rbShutdown_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub rbShutdown_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbShutdown.CheckedChanged
     If rbShutdown.Checked = True Then
       rbLogout.CheckState = CheckState.Unchecked
       rbReboot.CheckState = CheckState.Unchecked
@@ -157,7 +185,7 @@ Partial Public Class iRadioMain
     End If
   End Sub
 
-  Private Sub rbOpen_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub rbOpen_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbOpen.CheckedChanged
     If rbOpen.Checked = True Then
       rbLogout.CheckState = CheckState.Unchecked
       rbReboot.CheckState = CheckState.Unchecked
@@ -166,7 +194,7 @@ Partial Public Class iRadioMain
     End If
   End Sub
 
-  Private Sub rbClose_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub rbClose_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbClose.CheckedChanged
     If rbClose.Checked = True Then
       rbLogout.CheckState = CheckState.Unchecked
       rbReboot.CheckState = CheckState.Unchecked
@@ -180,7 +208,7 @@ Partial Public Class iRadioMain
   ''' nothing. Every colour handler must clear all seven other items, so adding a colour means
   ''' editing each handler.
   ''' </summary>
-  Private Sub mnuBlue_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub mnuBlue_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuBlue.Click
     If Settings.Color <> "Blue" Then
       mnuBlue.Image = My.Resources.Checked
       mnuYellow.Image = Nothing
@@ -197,7 +225,7 @@ Partial Public Class iRadioMain
     End If
   End Sub
 
-  Private Sub mnuYellow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub mnuYellow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuYellow.Click
     If Settings.Color <> "Yellow" Then
       mnuBlue.Image = Nothing
       mnuYellow.Image = My.Resources.Checked
@@ -214,7 +242,7 @@ Partial Public Class iRadioMain
     End If
   End Sub
 
-  Private Sub mnuFuchsia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub mnuFuchsia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFuchsia.Click
     If Settings.Color <> "Fuchsia" Then
       mnuBlue.Image = Nothing
       mnuYellow.Image = Nothing
@@ -231,7 +259,7 @@ Partial Public Class iRadioMain
     End If
   End Sub
 
-  Private Sub mnuGray_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub mnuGray_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuGray.Click
     If Settings.Color <> "Gray" Then
       mnuBlue.Image = Nothing
       mnuYellow.Image = Nothing
@@ -248,7 +276,7 @@ Partial Public Class iRadioMain
     End If
   End Sub
 
-  Private Sub mnuGreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub mnuGreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuGreen.Click
     If Settings.Color <> "Green" Then
       mnuBlue.Image = Nothing
       mnuYellow.Image = Nothing
@@ -265,7 +293,7 @@ Partial Public Class iRadioMain
     End If
   End Sub
 
-  Private Sub mnuOrange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub mnuOrange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOrange.Click
     If Settings.Color <> "Orange" Then
       mnuBlue.Image = Nothing
       mnuYellow.Image = Nothing
@@ -282,7 +310,7 @@ Partial Public Class iRadioMain
     End If
   End Sub
 
-  Private Sub mnuRed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub mnuRed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuRed.Click
     If Settings.Color <> "Red" Then
       mnuBlue.Image = Nothing
       mnuYellow.Image = Nothing
@@ -299,7 +327,7 @@ Partial Public Class iRadioMain
     End If
   End Sub
 
-  Private Sub mnuTeal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub mnuTeal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTeal.Click
     If Settings.Color <> "Teal" Then
       mnuBlue.Image = Nothing
       mnuYellow.Image = Nothing
@@ -320,7 +348,7 @@ Partial Public Class iRadioMain
   ''' Form.Opacity takes 0.0 to 1.0, so the 100% item sets 1 and the 90% item sets 0.9. My.Settings
   ''' stores the same value as a string.
   ''' </summary>
-  Private Sub mnuOpacity100_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub mnuOpacity100_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOpacity100.Click
     mnuOpacity100.Image = My.Resources.Checked
     mnuOpacity90.Image = Nothing
     mnuOpacity80.Image = Nothing
@@ -337,7 +365,7 @@ Partial Public Class iRadioMain
     My.Settings.Save()
   End Sub
 
-  Private Sub mnuOpacity90_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub mnuOpacity90_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOpacity90.Click
     mnuOpacity100.Image = Nothing
     mnuOpacity90.Image = My.Resources.Checked
     mnuOpacity80.Image = Nothing
@@ -349,12 +377,12 @@ Partial Public Class iRadioMain
     mnuOpacity20.Image = Nothing
     mnuOpacity10.Image = Nothing
     Me.Opacity = 0.9
-    Settings.Opacity = 1
+    Settings.Opacity = 0.9
     My.Settings.Opacity = "0.9"
     My.Settings.Save()
   End Sub
 
-  Private Sub mnuOpacity80_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub mnuOpacity80_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOpacity80.Click
     mnuOpacity100.Image = Nothing
     mnuOpacity90.Image = Nothing
     mnuOpacity80.Image = My.Resources.Checked
@@ -366,12 +394,12 @@ Partial Public Class iRadioMain
     mnuOpacity20.Image = Nothing
     mnuOpacity10.Image = Nothing
     Me.Opacity = 0.8
-    Settings.Opacity = 1
+    Settings.Opacity = 0.8
     My.Settings.Opacity = "0.8"
     My.Settings.Save()
   End Sub
 
-  Private Sub mnuOpacity70_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub mnuOpacity70_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOpacity70.Click
     mnuOpacity100.Image = Nothing
     mnuOpacity90.Image = Nothing
     mnuOpacity80.Image = Nothing
@@ -383,12 +411,12 @@ Partial Public Class iRadioMain
     mnuOpacity20.Image = Nothing
     mnuOpacity10.Image = Nothing
     Me.Opacity = 0.7
-    Settings.Opacity = 1
+    Settings.Opacity = 0.7
     My.Settings.Opacity = "0.7"
     My.Settings.Save()
   End Sub
 
-  Private Sub mnuOpacity60_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub mnuOpacity60_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOpacity60.Click
     mnuOpacity100.Image = Nothing
     mnuOpacity90.Image = Nothing
     mnuOpacity80.Image = Nothing
@@ -400,12 +428,12 @@ Partial Public Class iRadioMain
     mnuOpacity20.Image = Nothing
     mnuOpacity10.Image = Nothing
     Me.Opacity = 0.6
-    Settings.Opacity = 1
+    Settings.Opacity = 0.6
     My.Settings.Opacity = "0.6"
     My.Settings.Save()
   End Sub
 
-  Private Sub mnuOpacity50_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub mnuOpacity50_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOpacity50.Click
     mnuOpacity100.Image = Nothing
     mnuOpacity90.Image = Nothing
     mnuOpacity80.Image = Nothing
@@ -417,12 +445,12 @@ Partial Public Class iRadioMain
     mnuOpacity20.Image = Nothing
     mnuOpacity10.Image = Nothing
     Me.Opacity = 0.5
-    Settings.Opacity = 0
+    Settings.Opacity = 0.5
     My.Settings.Opacity = "0.5"
     My.Settings.Save()
   End Sub
 
-  Private Sub mnuOpacity40_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub mnuOpacity40_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOpacity40.Click
     mnuOpacity100.Image = Nothing
     mnuOpacity90.Image = Nothing
     mnuOpacity80.Image = Nothing
@@ -434,12 +462,12 @@ Partial Public Class iRadioMain
     mnuOpacity20.Image = Nothing
     mnuOpacity10.Image = Nothing
     Me.Opacity = 0.4
-    Settings.Opacity = 0
+    Settings.Opacity = 0.4
     My.Settings.Opacity = "0.4"
     My.Settings.Save()
   End Sub
 
-  Private Sub mnuOpacity30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub mnuOpacity30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOpacity30.Click
     mnuOpacity100.Image = Nothing
     mnuOpacity90.Image = Nothing
     mnuOpacity80.Image = Nothing
@@ -451,12 +479,12 @@ Partial Public Class iRadioMain
     mnuOpacity20.Image = Nothing
     mnuOpacity10.Image = Nothing
     Me.Opacity = 0.3
-    Settings.Opacity = 0
+    Settings.Opacity = 0.3
     My.Settings.Opacity = "0.3"
     My.Settings.Save()
   End Sub
 
-  Private Sub mnuOpacity20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub mnuOpacity20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOpacity20.Click
     mnuOpacity100.Image = Nothing
     mnuOpacity90.Image = Nothing
     mnuOpacity80.Image = Nothing
@@ -468,12 +496,12 @@ Partial Public Class iRadioMain
     mnuOpacity20.Image = My.Resources.Checked
     mnuOpacity10.Image = Nothing
     Me.Opacity = 0.2
-    Settings.Opacity = 0
+    Settings.Opacity = 0.2
     My.Settings.Opacity = "0.2"
     My.Settings.Save()
   End Sub
 
-  Private Sub mnuOpacity10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub mnuOpacity10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOpacity10.Click
     mnuOpacity100.Image = Nothing
     mnuOpacity90.Image = Nothing
     mnuOpacity80.Image = Nothing
@@ -485,7 +513,7 @@ Partial Public Class iRadioMain
     mnuOpacity20.Image = Nothing
     mnuOpacity10.Image = My.Resources.Checked
     Me.Opacity = 0.1
-    Settings.Opacity = 0
+    Settings.Opacity = 0.1
     My.Settings.Opacity = "0.1"
     My.Settings.Save()
   End Sub
@@ -494,12 +522,12 @@ Partial Public Class iRadioMain
   ''' Assigning a progress bar Value outside its Minimum..Maximum throws
   ''' ArgumentOutOfRangeException. bufferingProgress is a percentage.
   ''' </summary>
-  Private Sub tmrBuffering_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub tmrBuffering_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrBuffering.Tick
     lblBuffering.Text = "缓冲 " + Player.network.bufferingProgress.ToString + "%"
     prgStatusStrip.Value = Player.network.bufferingProgress
   End Sub
 
-  Private Sub tmrDisplay_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub tmrDisplay_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrDisplay.Tick
     lblStatus.Text = StationInfo.Status
     lblCurrentPosition.Text = StationInfo.CurrentPosition
     ' The label is filled only while it is empty, so once set it keeps its text on later ticks.
@@ -528,7 +556,7 @@ Partial Public Class iRadioMain
   ''' neither visualizations nor cover art is enabled, the flag stays False. The next tick then
   ''' takes the second branch again.
   ''' </summary>
-  Private Sub tmrRotatePictureText_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub tmrRotatePictureText_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrRotatePictureText.Tick
     Try
       If mDisplayStationInfo = True Then
         ' 5000 ms gives 5 seconds of station picture before the next tick switches back.

@@ -12,7 +12,7 @@ Partial Public Class iRadioMain
     ''' NetworkInfo and StationInfo. The statistics labels are written only while StatisticsForm is
     ''' visible. The structures are filled on every tick either way.
     ''' </summary>
-    Private Sub tmrInfo_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tmrInfo_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrInfo.Tick
         ClearStructures()
 
         If StatisticsForm.Visible = True Then
@@ -102,7 +102,7 @@ Partial Public Class iRadioMain
 
     End Sub
 
-    Private Sub Player_VisibleChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub Player_VisibleChanged(sender As System.Object, e As System.EventArgs) Handles Player.VisibleChanged
 
         If Player.Visible = True Then
             mnuNiShowVisualizationsFullScreen.Enabled = True
@@ -116,7 +116,7 @@ Partial Public Class iRadioMain
     ''' Full screen is entered only while playing and only when the control is visible. The tray
     ''' menu item below uses the same two conditions.
     ''' </summary>
-    Private Sub Player_DoubleClickEvent(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_DoubleClickEvent)
+    Private Sub Player_DoubleClickEvent(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_DoubleClickEvent) Handles Player.DoubleClickEvent
 
         If Player.playState = WMPPlayState.wmppsPlaying Then
             If Player.Visible = True Then
@@ -130,7 +130,7 @@ Partial Public Class iRadioMain
     ''' When buffering ends, the timer stops and the progress bar is hidden and reset to 0, so the
     ''' next buffering run starts from empty.
     ''' </summary>
-    Private Sub Player_Buffering(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_BufferingEvent)
+    Private Sub Player_Buffering(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_BufferingEvent) Handles Player.Buffering
 
         If e.start = True Then
             tmrBuffering.Enabled = True
@@ -148,7 +148,7 @@ Partial Public Class iRadioMain
     ''' The info timer starts only after the media is open, because its tick reads currentMedia and
     ''' currentPlaylist.
     ''' </summary>
-    Private Sub Player_OpenStateChange(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_OpenStateChangeEvent)
+    Private Sub Player_OpenStateChange(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_OpenStateChangeEvent) Handles Player.OpenStateChange
 
         If e.newState = WMPOpenState.wmposMediaOpen Then
             tmrInfo.Enabled = True
@@ -157,7 +157,7 @@ Partial Public Class iRadioMain
 
     End Sub
 
-    Private Sub Player_PlayStateChange(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_PlayStateChangeEvent)
+    Private Sub Player_PlayStateChange(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_PlayStateChangeEvent) Handles Player.PlayStateChange
         Dim newState As WMPPlayState = CType(e.newState, WMPPlayState)
 
         ' e.newState is an Integer compared against enum values. The typed copy is what SetUIState
@@ -201,7 +201,7 @@ Partial Public Class iRadioMain
     ''' Sorts player errors into silent retries, explained messages and generic messages, then may
     ''' offer to delete the station.
     ''' </summary>
-    Private Sub Player_MediaError(ByVal sender As System.Object, ByVal e As AxWMPLib._WMPOCXEvents_MediaErrorEvent)
+    Private Sub Player_MediaError(ByVal sender As System.Object, ByVal e As AxWMPLib._WMPOCXEvents_MediaErrorEvent) Handles Player.MediaError
 
         Dim mediaobject As IWMPMedia2 = CType(e.pMediaObject, IWMPMedia2)
         Dim errItem As IWMPErrorItem = mediaobject.Error
@@ -425,7 +425,7 @@ Partial Public Class iRadioMain
     ''' Order matters: the shortcut is cleared and the buttons reset before SetStations rebuilds
     ''' them.
     ''' </summary>
-    Private Sub mnuClearStation_Click(sender As Object, e As EventArgs)
+    Private Sub mnuClearStation_Click(sender As Object, e As EventArgs) Handles mnuClearStation.Click
         ClearStation(Me)
         ClearRadioButtons(Me)
 
@@ -490,10 +490,10 @@ Partial Public Class iRadioMain
     ''' Restoring hides the tray icon and detaches its menu. Topmost is reapplied only when
     ''' KeepOnTop is set.
     ''' </summary>
-    Private Sub mnuNiRestore_Click(sender As Object, e As EventArgs)
+    Private Sub mnuNiRestore_Click(sender As Object, e As EventArgs) Handles mnuNiRestore.Click
         Me.WindowState = FormWindowState.Normal
         Me.ShowInTaskbar = True
-        Me.Opacity = 1.0
+        SetOpacity(Me, Settings.Opacity)
 
         NotifyIcon.Visible = False
         NotifyIcon.ContextMenuStrip = Nothing
@@ -503,15 +503,15 @@ Partial Public Class iRadioMain
         End If
     End Sub
 
-    Private Sub mnuNiMute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuNiMute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNiMute.Click
         Mute()
     End Sub
 
-    Private Sub mnuNiPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuNiPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNiPlay.Click
         Play()
     End Sub
 
-    Private Sub mnuNiVolume_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuNiVolume_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNiVolume.Click
 
         ' ShowDialog throws on a form that is already visible, so this check is required.
         If VolumeForm.Visible = False Then
@@ -520,7 +520,7 @@ Partial Public Class iRadioMain
 
     End Sub
 
-    Private Sub mnuNiShowVisualizationsFullScreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuNiShowVisualizationsFullScreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNiShowVisualizationsFullScreen.Click
 
         If Player.playState = WMPPlayState.wmppsPlaying Then
             If Player.Visible = True Then
@@ -530,24 +530,24 @@ Partial Public Class iRadioMain
 
     End Sub
 
-    Private Sub mnuNiDisconnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuNiDisconnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNiDisconnect.Click
         Disconnect()
         ClearRadioButtons(Me)
     End Sub
 
-    Private Sub mnuNiAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuNiAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNiAbout.Click
         ' Manual start position makes the dialog open at AboutBox's existing Location.
         AboutBox.StartPosition = FormStartPosition.Manual
         AboutBox.ShowDialog()
     End Sub
 
-    Private Sub mnuNiExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuNiExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNiExit.Click
 
         AppExit()
 
     End Sub
 
-    Private Sub mnuNewStationList_Click(sender As Object, e As EventArgs)
+    Private Sub mnuNewStationList_Click(sender As Object, e As EventArgs) Handles mnuNewStationList.Click
 
         StationListEditDialog.lblForm.Text = "新增电台列表"
         StationListEditDialog.txtStationList.Text = ""

@@ -5,7 +5,7 @@ Imports System.IO
 Partial Public Class iRadioMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub mnuDeleteStationList_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mnuDeleteStationList_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuDeleteStationList.Click
         ' This is the fallback when the selected tab is none of the four list tabs, e.g. the
         ' station list tab.
         Dim lvw As ListView = lvwChinaRadio
@@ -45,7 +45,7 @@ Partial Public Class iRadioMain
         End If
     End Sub
 
-    Private Sub mnuEditStationList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuEditStationList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEditStationList.Click
         Dim lvw As ListView = lvwChinaRadio
         Select Case TabControl.SelectedTab.Name
             Case tabChinaRadio.Name
@@ -125,11 +125,11 @@ Partial Public Class iRadioMain
 
     End Sub
 
-    Private Sub mnuSelectStationList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuSelectStationList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSelectStationList.Click
         SelectStationList()
     End Sub
 
-    Private Sub StationLists_ItemActivate(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub StationLists_ItemActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvwChinaRadio.ItemActivate, lvwWorldRadio.ItemActivate, lvwChinaTV.ItemActivate, lvwWorldTV.ItemActivate
         SelectStationList()
     End Sub
 
@@ -233,7 +233,7 @@ Partial Public Class iRadioMain
         End If
     End Sub
 
-    Private Sub lblStation_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblStation_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblStation.TextChanged
         Dim familyName As String = "宋体"
         Dim rect As Size = New Size(172, 25)
         ' The caption tries 14, 12, 10, 9 and 8 points in turn and takes the first size at which
@@ -269,7 +269,7 @@ Partial Public Class iRadioMain
         lblStation.Font = New Font(familyName, 8)
     End Sub
 
-    Private Sub lblLocation_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblLocation_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblLocation.TextChanged
         Dim familyName As String = "宋体"
         Dim rect As Size = New Size(172, 25)
         ' The sizes tried here are 13, 12, 10, 9 and 8 points, within the same 172 by 25 pixel box
@@ -303,7 +303,7 @@ Partial Public Class iRadioMain
         lblLocation.Font = New Font(familyName, 8)
     End Sub
 
-    Private Sub lblSlogan_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblSlogan_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblSlogan.TextChanged
         Dim familyName As String = "宋体"
         ' The slogan box is wider and lower, so it tries 12, 10, 9 and 8 points within 315 by 20
         ' pixels.
@@ -340,7 +340,7 @@ Partial Public Class iRadioMain
         Return PixSize
     End Function
 
-    Private Sub mnuLvPlay_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mnuLvPlay_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStationLvPlay.Click
         ' Only a selection that passes validation is played and added to the history. Otherwise
         ' the click has no effect.
         If ValidateSelectedInfo() Then
@@ -351,11 +351,11 @@ Partial Public Class iRadioMain
         End If
     End Sub
 
-    Private Sub mnuDeleteStation_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mnuDeleteStation_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStationDeleteStation.Click
         DeleteSelectedStation(False)
     End Sub
 
-    Private Sub mnuEditStation_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mnuEditStation_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStationEditStation.Click
         Try
 
             Dim stationName As String
@@ -439,7 +439,7 @@ Partial Public Class iRadioMain
 
     End Sub
 
-    Private Sub mnuNewStation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuNewStation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNewStation.Click
 
         StationEditDialog.lblForm.Text = "新的频道"
         StationEditDialog.txtUrl.Text = ""
@@ -578,22 +578,22 @@ Partial Public Class iRadioMain
 
     End Sub
 
-    Private Sub mnuStationLvAddStation1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mnuStationLvAddStation1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStationLvAddStation1.Click
         StationListViewAddStation(Me, "rbtStation1")
     End Sub
-    Private Sub mnuStationLvAddStation2_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mnuStationLvAddStation2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStationLvAddStation2.Click
         StationListViewAddStation(Me, "rbtStation2")
     End Sub
-    Private Sub mnuStationLvAddStation3_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mnuStationLvAddStation3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStationLvAddStation3.Click
         StationListViewAddStation(Me, "rbtStation3")
     End Sub
-    Private Sub mnuStationLvAddStation4_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mnuStationLvAddStation4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStationLvAddStation4.Click
         StationListViewAddStation(Me, "rbtStation4")
     End Sub
-    Private Sub mnuStationLvAddStation5_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mnuStationLvAddStation5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStationLvAddStation5.Click
         StationListViewAddStation(Me, "rbtStation5")
     End Sub
-    Private Sub mnuStationLvAddStation6_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mnuStationLvAddStation6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStationLvAddStation6.Click
         StationListViewAddStation(Me, "rbtStation6")
     End Sub
 
@@ -601,7 +601,7 @@ Partial Public Class iRadioMain
     ''' Activating a row plays it only when AutoPlay is on, while the Play menu item plays
     ''' regardless.
     ''' </summary>
-    Private Sub lvwChannelList_ItemActivate(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lvwChannelList_ItemActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvwChannelList.ItemActivate
         If Settings.AutoPlay Then
             If ValidateSelectedInfo() Then
 

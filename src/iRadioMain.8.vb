@@ -18,7 +18,7 @@ Partial Public Class iRadioMain
 #End Region
 
     ' Each time the user clicks a row in the stations list, populate the selected station variables.
-    Private Sub lvwChannelList_ItemSelectionChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ListViewItemSelectionChangedEventArgs)
+    Private Sub lvwChannelList_ItemSelectionChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ListViewItemSelectionChangedEventArgs) Handles lvwChannelList.ItemSelectionChanged
         Try
             ' As the user browses the list, set the selected station variables to the browsed-to station.
             If e.IsSelected = True Then
@@ -79,7 +79,7 @@ Partial Public Class iRadioMain
         End Try
     End Sub
 
-    Private Sub lvwChinaRadio_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs)
+    Private Sub lvwChinaRadio_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvwChinaRadio.ColumnClick
         If mAscending = False Then
             mAscending = True
         Else
@@ -90,7 +90,7 @@ Partial Public Class iRadioMain
         lvwChinaRadio.ListViewItemSorter = New ListViewItemComparer(e.Column, mAscending)
     End Sub
 
-    Private Sub lvwChannelList_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs)
+    Private Sub lvwChannelList_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvwChannelList.ColumnClick
         If mAscending = False Then
             mAscending = True
         Else
@@ -99,7 +99,7 @@ Partial Public Class iRadioMain
         lvwChannelList.ListViewItemSorter = New ListViewItemComparer(e.Column, mAscending)
     End Sub
 
-    Private Sub lvwWorldRadio_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs)
+    Private Sub lvwWorldRadio_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvwWorldRadio.ColumnClick
         If mAscending = False Then
             mAscending = True
         Else
@@ -108,7 +108,7 @@ Partial Public Class iRadioMain
         lvwWorldRadio.ListViewItemSorter = New ListViewItemComparer(e.Column, mAscending)
     End Sub
 
-    Private Sub lvwChinaTV_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs)
+    Private Sub lvwChinaTV_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvwChinaTV.ColumnClick
         If mAscending = False Then
             mAscending = True
         Else
@@ -117,7 +117,7 @@ Partial Public Class iRadioMain
         lvwChinaTV.ListViewItemSorter = New ListViewItemComparer(e.Column, mAscending)
     End Sub
 
-    Private Sub lvwWorldTV_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs)
+    Private Sub lvwWorldTV_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvwWorldTV.ColumnClick
         If mAscending = False Then
             mAscending = True
         Else
@@ -126,7 +126,7 @@ Partial Public Class iRadioMain
         lvwWorldTV.ListViewItemSorter = New ListViewItemComparer(e.Column, mAscending)
     End Sub
 
-    Private Sub lvwCollect_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs)
+    Private Sub lvwCollect_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvwCollect.ColumnClick
         If mAscending = False Then
             mAscending = True
         Else
@@ -135,7 +135,7 @@ Partial Public Class iRadioMain
         lvwCollect.ListViewItemSorter = New ListViewItemComparer(e.Column, mAscending)
     End Sub
 
-    Private Sub lvwHistory_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs)
+    Private Sub lvwHistory_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvwHistory.ColumnClick
         If mAscending = False Then
             mAscending = True
         Else
@@ -265,7 +265,7 @@ Partial Public Class iRadioMain
         End If
     End Sub
 
-    Private Sub tabControl_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tabControl_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl.Click
         Dim lv As ListView = lvwChinaRadio
         Dim folder As String = ""
         ' This drops the first three characters of the tab name, so "tabChinaRadio" gives
@@ -434,107 +434,107 @@ Partial Public Class iRadioMain
         Next
     End Sub
 
-    Private Sub rbtStation1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub rbtStation1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles rbtStation1.MouseDown
         ' Pressing shows blue. Release and leave both return the border to black rather than the
         ' orange hover colour, even while the pointer is still over the button.
         rbtStation1.FlatAppearance.BorderColor = Color.DodgerBlue
     End Sub
 
-    Private Sub rbtStation1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub rbtStation1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles rbtStation1.MouseUp
         rbtStation1.FlatAppearance.BorderColor = Color.Black
     End Sub
 
-    Private Sub rbtStation1_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rbtStation1_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbtStation1.MouseEnter
         ' The search starts at the form so that the button is found inside any container.
         RadioButtonsMouseEnter(Me, "rbtStation1")
     End Sub
 
-    Private Sub rbtStation1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rbtStation1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbtStation1.MouseLeave
         RemoveTooltip()
         rbtStation1.FlatAppearance.BorderColor = Color.Black
     End Sub
 
-    Private Sub rbtStation2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub rbtStation2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles rbtStation2.MouseDown
         rbtStation2.FlatAppearance.BorderColor = Color.DodgerBlue
     End Sub
 
-    Private Sub rbtStation2_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub rbtStation2_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles rbtStation2.MouseUp
         rbtStation2.FlatAppearance.BorderColor = Color.Black
     End Sub
 
-    Private Sub rbtStation2_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rbtStation2_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbtStation2.MouseEnter
         RadioButtonsMouseEnter(Me, "rbtStation2")
     End Sub
 
-    Private Sub rbtStation2_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rbtStation2_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbtStation2.MouseLeave
         RemoveTooltip()
         rbtStation2.FlatAppearance.BorderColor = Color.Black
     End Sub
 
-    Private Sub rbtStation3_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub rbtStation3_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles rbtStation3.MouseDown
         rbtStation3.FlatAppearance.BorderColor = Color.DodgerBlue
     End Sub
 
-    Private Sub rbtStation3_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub rbtStation3_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles rbtStation3.MouseUp
         rbtStation3.FlatAppearance.BorderColor = Color.Black
     End Sub
 
-    Private Sub rbtStation3_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rbtStation3_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbtStation3.MouseEnter
         RadioButtonsMouseEnter(Me, "rbtStation3")
     End Sub
 
-    Private Sub rbtStation3_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rbtStation3_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbtStation3.MouseLeave
         RemoveTooltip()
         rbtStation3.FlatAppearance.BorderColor = Color.Black
     End Sub
 
-    Private Sub rbtStation4_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub rbtStation4_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles rbtStation4.MouseDown
         rbtStation4.FlatAppearance.BorderColor = Color.DodgerBlue
     End Sub
 
-    Private Sub rbtStation4_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub rbtStation4_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles rbtStation4.MouseUp
         rbtStation4.FlatAppearance.BorderColor = Color.Black
     End Sub
 
-    Private Sub rbtStation4_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rbtStation4_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbtStation4.MouseEnter
         RadioButtonsMouseEnter(Me, "rbtStation4")
     End Sub
 
-    Private Sub rbtStation4_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rbtStation4_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbtStation4.MouseLeave
         RemoveTooltip()
         rbtStation4.FlatAppearance.BorderColor = Color.Black
     End Sub
 
-    Private Sub rbtStation5_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub rbtStation5_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles rbtStation5.MouseDown
         rbtStation5.FlatAppearance.BorderColor = Color.DodgerBlue
     End Sub
 
-    Private Sub rbtStation5_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub rbtStation5_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles rbtStation5.MouseUp
         rbtStation5.FlatAppearance.BorderColor = Color.Black
     End Sub
 
-    Private Sub rbtStation5_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rbtStation5_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbtStation5.MouseEnter
         RadioButtonsMouseEnter(Me, "rbtStation5")
     End Sub
 
-    Private Sub rbtStation5_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rbtStation5_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbtStation5.MouseLeave
         RemoveTooltip()
         rbtStation5.FlatAppearance.BorderColor = Color.Black
     End Sub
 
-    Private Sub rbtStation6_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub rbtStation6_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles rbtStation6.MouseDown
         rbtStation6.FlatAppearance.BorderColor = Color.DodgerBlue
     End Sub
 
-    Private Sub rbtStation6_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub rbtStation6_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles rbtStation6.MouseUp
         rbtStation6.FlatAppearance.BorderColor = Color.Black
     End Sub
 
-    Private Sub rbtStation6_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rbtStation6_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbtStation6.MouseEnter
         RadioButtonsMouseEnter(Me, "rbtStation6")
     End Sub
 
-    Private Sub rbtStation6_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rbtStation6_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbtStation6.MouseLeave
         RemoveTooltip()
         rbtStation6.FlatAppearance.BorderColor = Color.Black
     End Sub

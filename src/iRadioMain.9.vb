@@ -81,7 +81,7 @@ Partial Public Class iRadioMain
     End Sub
 
 
-    Private Sub mnuStatistics_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuStatistics_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuStatistics.Click
 
 
         ' The dialog is shown with TopMost off so a topmost main form cannot sit over it. TopMost
@@ -94,7 +94,7 @@ Partial Public Class iRadioMain
 
     End Sub
 
-    Private Sub mnuAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAbout.Click
 
         If Settings.KeepOnTop = True Then TopMost = False
 
@@ -104,7 +104,7 @@ Partial Public Class iRadioMain
 
     End Sub
 
-    Private Sub mnuOpenUrl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuOpenUrl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOpenUrl.Click
 
         If Settings.KeepOnTop = True Then TopMost = False
 
@@ -149,7 +149,7 @@ Partial Public Class iRadioMain
     ''' Each display toggle flips the in-memory setting, shows or clears the check image, then saves
     ''' to My.Settings at once.
     ''' </summary>
-    Private Sub mnuDisplayTooltips_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuDisplayTooltips_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDisplayTooltips.Click
 
         If Settings.ToolTips = True Then
 
@@ -168,7 +168,7 @@ Partial Public Class iRadioMain
 
     End Sub
 
-    Private Sub mnuKeepOnTop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuKeepOnTop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuKeepOnTop.Click
 
         If Settings.KeepOnTop = True Then
 
@@ -189,7 +189,7 @@ Partial Public Class iRadioMain
 
     End Sub
 
-    Private Sub mnuStartAsIcon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuStartAsIcon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuStartAsIcon.Click
 
         If Settings.StartAsIcon = True Then
 
@@ -208,7 +208,7 @@ Partial Public Class iRadioMain
 
     End Sub
 
-    Private Sub mnuStartWithWindows_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuStartWithWindows_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuStartWithWindows.Click
 
         If Settings.StartWithWindows = True Then
 
@@ -230,7 +230,7 @@ Partial Public Class iRadioMain
 
     End Sub
 
-    Private Sub mnuCenterForm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuCenterForm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCenterForm.Click
 
         ' The centered position goes to both the in-memory and the persisted settings, so the next
         ' start uses it.
@@ -244,7 +244,7 @@ Partial Public Class iRadioMain
 
     End Sub
 
-    Private Sub mnuResetSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuResetSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuResetSettings.Click
 
         ' Button2 (No) is the default, so pressing Enter keeps the settings.
         Dim result As DialogResult = MessageBox.Show("你确定想要重新初始化所有的设置,包括快捷键也恢复成默认值?", My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
@@ -255,7 +255,7 @@ Partial Public Class iRadioMain
 
     End Sub
 
-    Private Sub mnuDisplaySplashScreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuDisplaySplashScreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDisplaySplashScreen.Click
 
         If Settings.DisplaySplashScreen = True Then
 
@@ -274,7 +274,7 @@ Partial Public Class iRadioMain
 
     End Sub
 
-    Private Sub mnuDisplayVisualizations_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuDisplayVisualizations_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDisplayVisualizations.Click
 
         If Settings.DisplayVisualizations = True Then
 
@@ -308,7 +308,7 @@ Partial Public Class iRadioMain
 
     End Sub
 
-    Private Sub mnuRotateStationInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuRotateStationInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuRotateStationInfo.Click
 
         If Settings.RotateStationInfo = True Then
 
@@ -336,7 +336,7 @@ Partial Public Class iRadioMain
 
     End Sub
 
-    Private Sub mnuDisplayCoverArt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuDisplayCoverArt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDisplayCoverArt.Click
 
         If Settings.DisplayCoverArt = True Then
 
@@ -370,7 +370,7 @@ Partial Public Class iRadioMain
 
     End Sub
 
-    Private Sub mnuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExit.Click
 
         ' Dispose of the tray icon.
         NotifyIcon.Dispose()
@@ -380,13 +380,13 @@ Partial Public Class iRadioMain
 
     End Sub
 
-    Private Sub mnuDisconnect_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub mnuDisconnect_Click(sender As System.Object, e As System.EventArgs) Handles mnuDisconnect.Click
 
         Disconnect()
 
     End Sub
 
-    Private Sub iRadio_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub iRadio_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Try
                 ' Takes the major version before the first dot, e.g. "12.0.7601" gives 12.
@@ -457,6 +457,7 @@ Partial Public Class iRadioMain
             ' Stops the player control from showing its own error dialogs for stream failures.
             Player.settings.enableErrorDialogs = False
 
+            LoadSettings()
             SetOptions()
             LBToday.Text = Format(Now, "当前时间：yyyy年MM月dd日 HH时mm分ss秒")
 
@@ -513,7 +514,7 @@ Partial Public Class iRadioMain
         Return macs
     End Function
 
-    Private Sub iRadioMain_SizeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iRadioMain_SizeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.SizeChanged
 
         ' Minimizing hides the form from the taskbar and makes it fully transparent, leaving only
         ' the tray icon to bring it back.
@@ -556,7 +557,7 @@ Partial Public Class iRadioMain
 
     End Sub
 
-    Private Sub iRadioMain_Move(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iRadioMain_Move(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Move
 
         ' Only the in-memory position is updated here. It is not saved to My.Settings.
         Settings.XPosition = Location.X
@@ -565,7 +566,7 @@ Partial Public Class iRadioMain
     End Sub
 
 
-    Private Sub iRadioMain_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub iRadioMain_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 
         ' Escape sends the form to the tray and leaves player full screen.
         If e.KeyCode = Keys.Escape Then
@@ -607,7 +608,7 @@ Partial Public Class iRadioMain
 
     End Sub
 
-    Private Sub iRadioMain_Shown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub iRadioMain_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
 
         Try
 
@@ -685,7 +686,7 @@ Partial Public Class iRadioMain
                 ' Lets the pending window state and taskbar changes be processed before the form
                 ' is made opaque.
                 Application.DoEvents()
-                Me.Opacity = 1
+                SetOpacity(Me, Settings.Opacity)
                 Me.NotifyIcon.Visible = False
                 Me.NotifyIcon.ContextMenuStrip = Nothing
 
@@ -699,20 +700,20 @@ Partial Public Class iRadioMain
 
     End Sub
 
-    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         ' Starts the Internet Explorer executable by name rather than the default browser.
         System.Diagnostics.Process.Start("IEXPLORE.EXE", "http://www.radio-portal.example/app/app_client/addchannel.php")
     End Sub
 
-    Private Sub btnChannel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnChannel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChannel.Click
         System.Diagnostics.Process.Start("IEXPLORE.EXE", "http://www.radio-portal.example/app/app_client/allchannel.php")
     End Sub
 
-    Private Sub mnuFeedback_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuFeedback_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFeedback.Click
         System.Diagnostics.Process.Start("IEXPLORE.EXE", "http://www.radio-portal.example/home/space.php?uid=3&do=thread&id=242")
     End Sub
 
-    Private Sub mnuUpgrade_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuUpgrade_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuUpgrade.Click
 
         Me.WebBrowser2.Navigate("http://www.vendor.example/app/iradio/update.html")
         ' OldVersion must have at least five characters or Substring throws.

@@ -342,8 +342,8 @@ Namespace AxWMPLib
         End Sub
 
         ''' <summary>
-        ''' Starts opening URL: Buffering starts at once, and the rest follows when the request
-        ''' is answered, back on the calling thread.
+        ''' Starts opening URL: Buffering starts at once, and the rest follows on the control's
+        ''' thread when the request is answered.
         ''' </summary>
         Friend Sub Open()
             If URL = "" OrElse mPlayState = WMPPlayState.wmppsPlaying OrElse
@@ -356,15 +356,18 @@ Namespace AxWMPLib
             network.bufferingProgress = 0
             RaiseEvent Buffering(Me, New _WMPOCXEvents_BufferingEvent(True))
 
-            Dim context As SynchronizationContext = SynchronizationContext.Current
-            If context Is Nothing Then
-                Opened(ticket, address, Download(address))
-            Else
+            If IsHandleCreated Then
                 ThreadPool.QueueUserWorkItem(
                     Sub()
                         Dim result As DownloadResult = Download(address)
-                        context.Post(Sub() Opened(ticket, address, result), Nothing)
+                        Try
+                            BeginInvoke(New MethodInvoker(Sub() Opened(ticket, address, result)))
+                        Catch ex As InvalidOperationException
+                            ' The control was closed meanwhile.
+                        End Try
                     End Sub)
+            Else
+                Opened(ticket, address, Download(address))
             End If
         End Sub
 

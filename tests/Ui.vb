@@ -115,6 +115,15 @@ Friend NotInheritable Class Ui
         End While
     End Sub
 
+    ''' <summary>
+    ''' Raises one of a control's events as the user's mouse or keyboard would, through its
+    ''' protected On... method, e.g. Raise(list, "OnItemActivate", EventArgs.Empty).
+    ''' </summary>
+    Friend Shared Sub Raise(ByVal target As Control, ByVal method As String, ByVal e As EventArgs)
+        target.GetType().GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic,
+                                   Nothing, {e.GetType()}, Nothing).Invoke(target, {e})
+    End Sub
+
     ''' <summary>Pumps messages for the given time.</summary>
     Friend Shared Sub Pump(ByVal milliseconds As Integer)
         Dim deadline As DateTime = DateTime.Now.AddMilliseconds(milliseconds)

@@ -24,6 +24,11 @@ Public MustInherit Class WindowTest
             IO.File.Copy(file, Path.Combine(DataFolder, Path.GetFileName(file)))
         Next
         EvreRen.ModuleBase.gAppDataFolder = DataFolder
+        For Each list As Collection In {EvreRen.ModuleBase.gStationName, EvreRen.ModuleBase.gStationLocation,
+                                        EvreRen.ModuleBase.gStationFormat, EvreRen.ModuleBase.gStationWebsite,
+                                        EvreRen.ModuleBase.gStationUri}
+            list.Clear()
+        Next
         Dim saved As EvreRen.My.MySettings = EvreRen.My.MySettings.Default
         For Each setting As SettingsProperty In saved.Properties
             saved(setting.Name) = setting.DefaultValue
@@ -35,11 +40,49 @@ Public MustInherit Class WindowTest
     Protected Shared Function ShowMain() As EvreRen.iRadioMain
         Dim main As EvreRen.iRadioMain = EvreRen.My.MyProject.Forms.iRadioMain
         main.Show()
-        Application.DoEvents()
+        Ui.Pump(200)
         Return main
     End Function
 
+    ''' <summary>Stores a saved setting, as an earlier run of the program would have.</summary>
+    Protected Shared Sub Save(ByVal name As String, ByVal value As String)
+        EvreRen.My.MySettings.Default(name) = value
+        EvreRen.My.MySettings.Default.Save()
+    End Sub
+
+    Protected Shared Function Saved(ByVal name As String) As String
+        Return CStr(EvreRen.My.MySettings.Default(name))
+    End Function
+
+    ''' <summary>A local file for the player to open, as the URL of a station.</summary>
+    Protected Function Stream(ByVal name As String) As String
+        Dim file As String = Path.Combine(DataFolder, name & ".mp3")
+        IO.File.WriteAllBytes(file, New Byte(20000) {})
+        Return New Uri(file).AbsoluteUri
+    End Function
+
+    ''' <summary>The stations of a station-list file, as name|location|format|website|uri.</summary>
+    Protected Shared Function Stations(ByVal file As String) As String()
+        Return XDocument.Load(file).Root.Elements("station").Select(
+            Function(s) String.Join("|", s.Elements().Select(Function(field) field.Value))).ToArray()
+    End Function
+
+    ''' <summary>The colour of a skin image, which tells the placeholder images apart.</summary>
+    Protected Shared Function Pixel(ByVal image As Image) As Color
+        Return DirectCast(image, Bitmap).GetPixel(0, 0)
+    End Function
+
+    Protected Shared Function Pixel(ByVal resource As String) As Color
+        Return Pixel(DirectCast(EvreRen.My.Resources.ResourceManager.GetObject(resource), Image))
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
+        CloseWindows()
+        Directory.Delete(DataFolder, True)
+    End Sub
+
+    ''' <summary>Closes every window, as when the program ends.</summary>
+    Protected Shared Sub CloseWindows()
         Ui.Run(Sub()
                    For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
                        open.Dispose()
@@ -54,7 +97,6 @@ Public MustInherit Class WindowTest
                        .VolumeForm = Nothing
                    End With
                End Sub)
-        Directory.Delete(DataFolder, True)
     End Sub
 
 End Class
