@@ -85,6 +85,8 @@ Friend NotInheritable Class Ui
     End Function
 
     Private Shared Sub AnswerOpenDialog(ByVal sender As Object, ByVal e As EventArgs)
+        ' A dialog that closed may open again, as the same default instance.
+        Answered.RemoveWhere(Function(answeredForm) Not answeredForm.Visible)
         For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If open.Visible AndAlso open.Modal AndAlso Answered.Add(open) Then
                 If Answers.Count = 0 Then

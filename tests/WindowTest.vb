@@ -67,6 +67,38 @@ Public MustInherit Class WindowTest
             Function(s) String.Join("|", s.Elements().Select(Function(field) field.Value))).ToArray()
     End Function
 
+    ''' <summary>
+    ''' Writes a station-list file in the data folder as the program writes them; each station is
+    ''' given as name|location|format|website|uri.
+    ''' </summary>
+    Protected Sub WriteList(ByVal file As String, ByVal comment As String, ByVal ParamArray stations As String())
+        Dim names As String() = {"name", "location", "format", "website", "uri"}
+        Dim list As New XDocument(New XComment("(StationList)" & comment),
+                                  New XElement("stationList", stations.Select(
+                                      Function(station) New XElement("station", station.Split("|"c).Select(
+                                          Function(field, i) New XElement(names(i), field))))))
+        list.Save(Path.Combine(DataFolder, file))
+    End Sub
+
+    ''' <summary>The rows of a list view, each as its columns joined with |.</summary>
+    Protected Shared Function Rows(ByVal list As ListView) As String()
+        Return list.Items.Cast(Of ListViewItem)().Select(
+            Function(item) String.Join("|", item.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(cell) cell.Text))).ToArray()
+    End Function
+
+    ''' <summary>Clicks a tab of the main window's tab control.</summary>
+    Protected Shared Sub ClickTab(ByVal page As TabPage)
+        Dim tabs As TabControl = DirectCast(page.Parent, TabControl)
+        tabs.SelectedTab = page
+        Ui.Raise(tabs, "OnClick", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Selects one row of a list view, as a click on it does.</summary>
+    Protected Shared Sub SelectRow(ByVal list As ListView, ByVal index As Integer)
+        list.SelectedItems.Clear()
+        list.Items(index).Selected = True
+    End Sub
+
     ''' <summary>The colour of a skin image, which tells the placeholder images apart.</summary>
     Protected Shared Function Pixel(ByVal image As Image) As Color
         Return DirectCast(image, Bitmap).GetPixel(0, 0)
