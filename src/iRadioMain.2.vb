@@ -1926,6 +1926,7 @@ Partial Public Class iRadioMain
         Me.Controls.Add(Me.WebBrowser2)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Fixed3D
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
         Me.MaximizeBox = False
         Me.Name = "iRadioMain"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual

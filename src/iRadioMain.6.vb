@@ -153,6 +153,9 @@ Partial Public Class iRadioMain
         If e.newState = WMPOpenState.wmposMediaOpen Then
             tmrInfo.Enabled = True
             ClearStructures()
+            ' The player reports an error after play returns; an opened URL that plays has none
+            ' left for mOpenUrl to keep from the delete prompt.
+            mOpenUrl = False
         End If
 
     End Sub

@@ -138,9 +138,6 @@ Partial Public Class iRadioMain
 
         Catch ex As NullReferenceException
 
-        Finally
-            ' Runs even when playback throws, so mOpenUrl is true only during this one call.
-            mOpenUrl = False
         End Try
 
     End Sub

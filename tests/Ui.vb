@@ -28,7 +28,10 @@ Friend NotInheritable Class Ui
                 AddHandler answerTimer.Tick, AddressOf AnswerOpenDialog
                 answerTimer.Start()
                 ready.Set()
-                Application.Run()
+                ' The program's exit ends the message loop; the next test needs it again.
+                Do
+                    Application.Run()
+                Loop
             End Sub)
         thread.SetApartmentState(ApartmentState.STA)
         thread.IsBackground = True
@@ -124,6 +127,16 @@ Friend NotInheritable Class Ui
     Friend Shared Sub Raise(ByVal target As Control, ByVal method As String, ByVal e As EventArgs)
         target.GetType().GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic,
                                    Nothing, {e.GetType()}, Nothing).Invoke(target, {e})
+    End Sub
+
+    ''' <summary>
+    ''' Delivers a key press to a control as its window would get it, so that the form sees it first
+    ''' when it previews keys.
+    ''' </summary>
+    Friend Shared Sub PressKey(ByVal target As Control, ByVal key As Keys)
+        Dim message As Message = Message.Create(target.Handle, &H100, New IntPtr(key), IntPtr.Zero)
+        GetType(Control).GetMethod("ProcessKeyMessage", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
+            Invoke(target, {message})
     End Sub
 
     ''' <summary>Pumps messages for the given time.</summary>
