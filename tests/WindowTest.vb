@@ -116,6 +116,12 @@ Public MustInherit Class WindowTest
     ''' <summary>Closes every window, as when the program ends.</summary>
     Protected Shared Sub CloseWindows()
         Ui.Run(Sub()
+                   ' The main window leaves its components, its timers among them, undisposed.
+                   Dim main As EvreRen.iRadioMain = EvreRen.My.MyProject.Forms.m_iRadioMain
+                   If main IsNot Nothing Then
+                       DirectCast(GetType(EvreRen.iRadioMain).GetField("components", Reflection.BindingFlags.Instance Or
+                           Reflection.BindingFlags.NonPublic).GetValue(main), IDisposable).Dispose()
+                   End If
                    For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
                        open.Dispose()
                    Next
