@@ -14,7 +14,7 @@ out=tests/bin/Debug/net48
 home=$(mktemp -d)
 set +e
 HOME=$home MONO_IOMAP=all PATH="$PWD/stubs/bin:$PATH" \
-    xvfb-run -a -s "-screen 0 1280x1024x24" mono "$out/xunit.console.exe" "$out/EvreRen.Tests.dll" -noappdomain -parallel none | tee "$home/result.txt"
+    xvfb-run -a -n $((100 + RANDOM % 500)) -s "-screen 0 1280x1024x24" mono "$out/xunit.console.exe" "$out/EvreRen.Tests.dll" -noappdomain -parallel none | tee "$home/result.txt"
 status=${PIPESTATUS[0]}
 set -e
 # xunit's summary is "Total: T, Errors: E, Failed: F, Skipped: S"; say it as passed and failed.
