@@ -9,10 +9,6 @@ Public Class PlayTests
         WriteList("ChinaRadio\网络电台.xml", "网络电台", "本地台|苏州|MP3|http://local.example|" & Url)
     End Sub
 
-    Private Shared Sub WaitForPlaying(ByVal main As EvreRen.iRadioMain)
-        Ui.WaitFor(Function() main.Player.playState = WMPLib.WMPPlayState.wmppsPlaying)
-    End Sub
-
     <Fact>
     Public Sub PlayingAStationFromTheListOpensItAndAddsItToTheHistory()
         Ui.Run(Sub()

@@ -4,10 +4,6 @@ Public Class PlayerTests
 
     Private Const Station As String = "本地台|苏州|MP3|http://local.example|"
 
-    Private Shared Sub WaitForPlaying(ByVal main As EvreRen.iRadioMain)
-        Ui.WaitFor(Function() main.Player.playState = WMPLib.WMPPlayState.wmppsPlaying)
-    End Sub
-
     Private Shared Function PlayFirstStation() As EvreRen.iRadioMain
         Dim main As EvreRen.iRadioMain = ShowMain()
         main.mnuStationLvPlay.PerformClick()

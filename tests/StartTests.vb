@@ -88,7 +88,7 @@ Public Class StartTests
         Save("LastButtonSelected", "rbtStation3")
         Ui.Run(Sub()
                    Dim main As EvreRen.iRadioMain = ShowMain()
-                   Ui.WaitFor(Function() main.Player.playState = WMPLib.WMPPlayState.wmppsPlaying)
+                   WaitForPlaying(main)
                    Assert.Equal(url, main.Player.URL)
                    Assert.Equal("本地台", main.lblStation.Text)
                End Sub)

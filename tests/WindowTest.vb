@@ -44,6 +44,11 @@ Public MustInherit Class WindowTest
         Return main
     End Function
 
+    ''' <summary>Pumps messages until the player plays.</summary>
+    Protected Shared Sub WaitForPlaying(ByVal main As EvreRen.iRadioMain)
+        Ui.WaitFor(Function() main.Player.playState = WMPLib.WMPPlayState.wmppsPlaying)
+    End Sub
+
     ''' <summary>Stores a saved setting, as an earlier run of the program would have.</summary>
     Protected Shared Sub Save(ByVal name As String, ByVal value As String)
         EvreRen.My.MySettings.Default(name) = value
