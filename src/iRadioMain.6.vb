@@ -333,9 +333,9 @@ Partial Public Class iRadioMain
                 mnuNiMute.Enabled = pausable
                 tmrDisplay.Enabled = False
                 lblStatus.Text = ""
-            ' Paused enables controls from cStop availability and shows the pause image. It is
+            ' Playing enables controls from cStop availability and shows the pause image. It is
             ' also the only state that turns tmrDisplay on.
-            Case WMPPlayState.wmppsPaused
+            Case WMPPlayState.wmppsPlaying
                 mnuDisconnect.Enabled = stoppable
                 mnuNiDisconnect.Enabled = stoppable
                 btnPlay.Enabled = stoppable
@@ -348,7 +348,7 @@ Partial Public Class iRadioMain
                 btnMute.Enabled = stoppable
                 mnuNiMute.Enabled = stoppable
                 tmrDisplay.Enabled = True
-            Case WMPPlayState.wmppsPlaying
+            Case WMPPlayState.wmppsPaused
                 mnuDisconnect.Enabled = pausable
                 mnuNiDisconnect.Enabled = pausable
                 btnPlay.Enabled = pausable

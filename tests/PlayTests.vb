@@ -26,6 +26,23 @@ Public Class PlayTests
     End Sub
 
     <Fact>
+    Public Sub WhilePlayingTheStatusBarShowsThePlayerAndPlayStops()
+        Ui.Run(Sub()
+                   Dim main As EvreRen.iRadioMain = ShowMain()
+                   main.mnuStationLvPlay.PerformClick()
+                   WaitForPlaying(main)
+                   Assert.Equal("暂停", main.mnuNiPlay.Text)
+                   Ui.WaitFor(Function() main.lblStatus.Text = "Playing")
+                   Assert.NotEqual("", main.lblCurrentPosition.Text)
+
+                   main.btnPlay.PerformClick()
+                   Assert.Equal(WMPLib.WMPPlayState.wmppsStopped, main.Player.playState)
+                   Assert.Equal("播放", main.mnuNiPlay.Text)
+                   Assert.Equal("", main.lblStatus.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ActivatingARowPlaysOnlyWithAutoPlay()
         Save("AutoPlay", "False")
         Ui.Run(Sub()
