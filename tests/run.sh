@@ -3,7 +3,7 @@
 # with a HOME of their own (Mono keeps user settings and its registry there).
 set -euo pipefail
 cd "$(dirname "$0")/.."
-packages="mono-devel libmono-system-windows-forms4.0-cil libgdiplus xvfb xauth fonts-wqy-zenhei"
+packages="mono-devel libmono-system-windows-forms4.0-cil libgdiplus xvfb xauth fonts-wqy-zenhei fonts-arphic-uming"
 missing=$(for p in $packages; do dpkg -s "$p" >/dev/null 2>&1 || echo "$p"; done)
 if [ -n "$missing" ]; then
     apt-get update
@@ -13,7 +13,7 @@ dotnet build tests/EvreRen.Tests.vbproj -nologo
 out=tests/bin/Debug/net48
 home=$(mktemp -d)
 set +e
-HOME=$home MONO_IOMAP=all PATH="$PWD/stubs/bin:$PATH" \
+HOME=$home MONO_IOMAP=all PATH="$PWD/stubs/bin:$PATH" FONTCONFIG_FILE="$PWD/stubs/fonts.conf" \
     xvfb-run -a -n $((100 + RANDOM % 500)) -s "-screen 0 1280x1024x24" mono "$out/xunit.console.exe" "$out/EvreRen.Tests.dll" -noappdomain -parallel none | tee "$home/result.txt"
 status=${PIPESTATUS[0]}
 set -e
