@@ -121,11 +121,14 @@ Public MustInherit Class WindowTest
     ''' <summary>Closes every window, as when the program ends.</summary>
     Protected Shared Sub CloseWindows()
         Ui.Run(Sub()
-                   ' The main window leaves its components, its timers among them, undisposed.
+                   ' The main window leaves its components, its timers among them, undisposed. Mono's
+                   ' NotifyIcon does not join the container it is given: left, its finalizer closes
+                   ' its balloon after the display is gone and ends the run with an exception.
                    Dim main As EvreRen.iRadioMain = EvreRen.My.MyProject.Forms.m_iRadioMain
                    If main IsNot Nothing Then
                        DirectCast(GetType(EvreRen.iRadioMain).GetField("components", Reflection.BindingFlags.Instance Or
                            Reflection.BindingFlags.NonPublic).GetValue(main), IDisposable).Dispose()
+                       main.NotifyIcon.Dispose()
                    End If
                    For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
                        open.Dispose()
