@@ -17,9 +17,14 @@ Xvfb -displayfd 3 -screen 0 1280x1024x24 -nolisten tcp 3>"$home/display" 2>/dev/
 xvfb=$!
 while [ ! -s "$home/display" ]; do kill -0 "$xvfb"; sleep 0.1; done
 set +e
-DISPLAY=:$(cat "$home/display") HOME=$home MONO_IOMAP=all PATH="$PWD/stubs/bin:$PATH" FONTCONFIG_FILE="$PWD/stubs/fonts.conf" \
-    mono "$out/xunit.console.exe" "$out/EvreRen.Tests.dll" -noappdomain -parallel none | tee "$home/result.txt"
-status=${PIPESTATUS[0]}
+# Mono now and then fails to open a display that is up ("Could not open display"); the run is
+# tried again then.
+for try in 1 2 3; do
+    DISPLAY=:$(cat "$home/display") HOME=$home MONO_IOMAP=all PATH="$PWD/stubs/bin:$PATH" FONTCONFIG_FILE="$PWD/stubs/fonts.conf" \
+        mono "$out/xunit.console.exe" "$out/EvreRen.Tests.dll" -noappdomain -parallel none 2>&1 | tee "$home/result.txt"
+    status=${PIPESTATUS[0]}
+    grep -q "Could not open display" "$home/result.txt" || break
+done
 set -e
 kill "$xvfb"
 # xunit's summary is "Total: T, Errors: E, Failed: F, Skipped: S"; say it as passed and failed.
