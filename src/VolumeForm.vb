@@ -3,8 +3,8 @@ Public Class VolumeForm
     ''' Read once when the form is built, so a later change to the screen's working area does not
     ''' move the panel.
     ''' </summary>
-    Private mScreenX As Integer = Screen.GetWorkingArea(Me).Width
-    Private mScreenY As Integer = Screen.GetWorkingArea(Me).Height
+    Private mScreenX As Integer = Screen.GetWorkingArea(Me).Right
+    Private mScreenY As Integer = Screen.GetWorkingArea(Me).Bottom
 
     Private Sub VolumeForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SetColor(Me, Settings.Color)
@@ -103,6 +103,8 @@ Public Class VolumeForm
     End Sub
 
     Private Sub tmrLower_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrLower.Tick
+        ' A close while the panel still rises ends the rise, which would otherwise undo each step.
+        tmrRaise.Stop()
         Dim y As Integer = Me.Location.Y
         If y < mScreenY Then
             Me.Location = New Point(mScreenX - Width - 25, y + 8)

@@ -79,6 +79,18 @@ Public Class PlayerTests
                    Assert.Equal(70, main.Player.settings.volume)
                    Assert.Equal(70, EvreRen.ModuleBase.Settings.Volume)
                    Assert.Equal("音量 70%", main.ToolTip2.GetToolTip(main.trkVolume))
+
+                   ' Closed while it still rises, it slides out too.
+                   Ui.Pump(100)
+                   Ui.Expect(Sub(form)
+                                 Dim volume As EvreRen.VolumeForm = DirectCast(form, EvreRen.VolumeForm)
+                                 Ui.WaitFor(Function() volume.Top < bottom)
+                                 Assert.True(volume.tmrRaise.Enabled)
+                                 volume.btnClose.PerformClick()
+                                 Ui.WaitFor(Function() Not volume.tmrLower.Enabled)
+                             End Sub)
+                   main.mnuNiVolume.PerformClick()
+                   Assert.True(panel.Top >= bottom)
                End Sub)
     End Sub
 
