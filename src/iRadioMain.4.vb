@@ -218,7 +218,8 @@ Partial Public Class iRadioMain
 
     ''' <summary>
     ''' Labels every preset button and its matching list-view menu item from the saved station name.
-    ''' With no name, the label falls back to "快捷键 " plus the button's number.
+    ''' With no name, the button falls back to the designer's "频道 " plus its number, which
+    ''' PlayRadioButton and ClearStation skip, and the menu item to "快捷键 " plus the number.
     ''' </summary>
     Private Sub SetStations(ByVal container As Control)
 
@@ -246,7 +247,7 @@ Partial Public Class iRadioMain
                         ' remainder must be the 1 to 6 suffix of an mnuStationLvAddStation item or
                         ' no menu text changes. A name shorter than ten characters throws
                         ' ArgumentOutOfRangeException, which this handler does not catch.
-                        rb.Text = "快捷键 " & rb.Name.Substring(10)
+                        rb.Text = "频道 " & rb.Name.Substring(10)
                         SetStationListViewContextMenuText("mnuStationLvAddStation" & rb.Name.Substring(10), "快捷键 " & rb.Name.Substring(10))
 
                     Else

@@ -100,7 +100,14 @@ Public Class PlayTests
                    main.mnuClearStation.PerformClick()
                    Assert.Equal("快捷键 2已经分配频道本地台" & vbCrLf & "你真的要清除这个快捷键吗?", Ui.Messages.Single())
                    Assert.Equal("", Saved("Station2Name"))
-                   Assert.Equal("快捷键 2", main.rbtStation2.Text)
+                   Assert.Equal("频道 2", main.rbtStation2.Text)
+                   Assert.Equal("快捷键 2", main.mnuStationLvAddStation2.Text)
+
+                   ' An empty preset is neither played nor cleared again.
+                   main.rbtStation2.PerformClick()
+                   Assert.False(main.rbtStation2.Font.Bold)
+                   Ui.Raise(main.rbtStation2, "OnMouseEnter", EventArgs.Empty)
+                   main.mnuClearStation.PerformClick()
                End Sub)
     End Sub
 
