@@ -10,9 +10,9 @@ Partial Public Class iRadioMain
 
     ''' <summary>
     ''' Replaces filePath with the in-memory station list, asking first if the file exists. Handled
-    ''' errors are reported in a message box and not rethrown.
+    ''' errors are reported in a message box and not rethrown. Returns True once the file is written.
     ''' </summary>
-    Private Shared Sub WriteXml(ByVal filePath As String, ByVal comment As String)
+    Private Shared Function WriteXml(ByVal filePath As String, ByVal comment As String) As Boolean
         Dim xWriter As XmlWriter = Nothing
         Try
             If File.Exists(filePath) Then
@@ -28,7 +28,7 @@ Partial Public Class iRadioMain
                 If res = DialogResult.Yes Then
                     File.Delete(filePath)
                 Else
-                    Exit Sub
+                    Return False
                 End If
             End If
 
@@ -38,6 +38,8 @@ Partial Public Class iRadioMain
             xmlSettings.Indent = True
             xmlSettings.OmitXmlDeclaration = False
             xmlSettings.NewLineOnAttributes = True
+            ' Closing the XmlWriter, in Finally too, closes the file.
+            xmlSettings.CloseOutput = True
             xWriter = XmlWriter.Create(s, xmlSettings)
             ' Write XML data.
             xWriter.WriteComment(comment)
@@ -77,6 +79,7 @@ Partial Public Class iRadioMain
             xWriter.Flush()
             xWriter.Close()
             s.Close()
+            Return True
         Catch ex As FileNotFoundException
             ' TopMost is turned off first so the message box is not hidden behind this form.
             If My.Forms.iRadioMain.TopMost = True Then
@@ -115,7 +118,8 @@ Partial Public Class iRadioMain
                 xWriter.Close()
             End If
         End Try
-    End Sub
+        Return False
+    End Function
 
     ''' <summary>
     ''' Returns the first comment in the file without its "(StationList)" marker. Returns "" when
@@ -128,7 +132,8 @@ Partial Public Class iRadioMain
         Try
             s = New StreamReader(filePath, System.Text.Encoding.UTF8)
             ' Load the reader with the data file.
-            nowReader = XmlReader.Create(s)
+            ' Closing the reader, in Finally too, closes the file.
+            nowReader = XmlReader.Create(s, New XmlReaderSettings With {.CloseInput = True})
             ' Parse the file up to the first node of type Comment.
             While nowReader.Read()
                 If nowReader.NodeType = XmlNodeType.Comment Then

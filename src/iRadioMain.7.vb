@@ -70,21 +70,23 @@ Partial Public Class iRadioMain
             StationListEditDialog.txtComment.Text = oldStationListComment
 
             ' TopMost is dropped while the modal dialog is open and set back after the list is
-            ' refreshed.
+            ' refreshed, or when the edit is cancelled or refused.
             If Settings.KeepOnTop Then
                 Me.TopMost = False
             End If
 
             If StationListEditDialog.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
+                If Settings.KeepOnTop Then Me.TopMost = True
                 Exit Sub
             End If
 
             If StationListEditDialog.txtComment.Text <> oldStationListComment Then
                 ' An empty comment is refused because a list without a comment would no longer
                 ' appear in the list view.
-                If StationListEditDialog.txtComment.Text = "" Then
+                If StationListEditDialog.txtComment.Text.Trim = "" Then
                     MessageBox.Show("注释不能为空.", My.Application.Info.Title, _
                                     MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    If Settings.KeepOnTop Then Me.TopMost = True
                     Exit Sub
                 End If
                 ' The new comment is written into the old file first. If a rename follows, it
@@ -96,8 +98,9 @@ Partial Public Class iRadioMain
             End If
 
             ' Under Option Compare Text this comparison ignores case, so changing only the case of
-            ' a name is not treated as a rename. The same holds for the comment check above.
-            If StationListEditDialog.txtStationList.Text <> oldStationListName Then
+            ' a name is not treated as a rename. The same holds for the comment check above. The
+            ' name is trimmed as the new file's name is, so added spaces alone rename nothing.
+            If StationListEditDialog.txtStationList.Text.Trim <> oldStationListName Then
                 'Edit / Rename Station List Name
                 gStationName.Clear()
                 gStationLocation.Clear()
@@ -106,15 +109,16 @@ Partial Public Class iRadioMain
                 gStationUri.Clear()
                 ' The rename copies the list and then deletes the old file: the old file is read,
                 ' written under the new name, and deleted only after the write. If the write
-                ' throws, the old list is still on disk.
+                ' fails, or replacing another list is declined, the old list is still on disk.
                 ReadXml(gAppDataFolder & "\" & Settings.SelectedFolder & "\" & oldStationListName & ".xml")
-                WriteXml(gAppDataFolder & "\" & Settings.SelectedFolder & "\" & _
+                If WriteXml(gAppDataFolder & "\" & Settings.SelectedFolder & "\" & _
                          StationListEditDialog.txtStationList.Text.Trim & ".xml", _
-                         "(StationList)" & StationListEditDialog.txtComment.Text.Trim)
+                         "(StationList)" & StationListEditDialog.txtComment.Text.Trim) Then
 
-                'Delete Station List
-                File.Delete(gAppDataFolder & "\" & Settings.SelectedFolder & "\" & _
-                            oldStationListName & ".xml")
+                    'Delete Station List
+                    File.Delete(gAppDataFolder & "\" & Settings.SelectedFolder & "\" & _
+                                oldStationListName & ".xml")
+                End If
             End If
             PopulateStationListsListView(lvw)
             If Settings.KeepOnTop Then
@@ -168,7 +172,6 @@ Partial Public Class iRadioMain
                     End If
                 Next
             End If
-            lvw.Cursor = Cursors.Hand
 
         Catch ex As NullReferenceException
             ' TopMost is dropped so the error box is not hidden behind the window. It is not
@@ -193,6 +196,8 @@ Partial Public Class iRadioMain
             MessageBox.Show("一个错误发生在 ""PopulateStationListsListView"", 系统返回如下信息:" & vbCrLf & ex.Message, _
                             My.Application.Info.Title, _
                             MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            lvw.Cursor = Cursors.Hand
         End Try
     End Sub
 
@@ -337,6 +342,7 @@ Partial Public Class iRadioMain
         ' TextRenderer measures the text as GDI will draw it on the label. This size includes
         ' padding.
         Dim PixSize As Size = TextRenderer.MeasureText(content, newFont)
+        newFont.Dispose()
         Return PixSize
     End Function
 
@@ -392,6 +398,7 @@ Partial Public Class iRadioMain
             End If
 
             If StationEditDialog.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
+                If Settings.KeepOnTop Then Me.TopMost = True
                 Exit Sub
             End If
 
@@ -404,12 +411,14 @@ Partial Public Class iRadioMain
             If newStationName = "" Then
                 MessageBox.Show("""频道名称"" 字段是必须的,不能为空. 系统没有做任何改动.", My.Application.Info.Title, _
                                 MessageBoxButtons.OK, MessageBoxIcon.Error)
+                If Settings.KeepOnTop Then Me.TopMost = True
                 Exit Sub
             End If
 
             If newStationUrl = "" Then
                 MessageBox.Show("""链接URL"" 字段是必须的,不能为空. 系统没有做任何改动.", My.Application.Info.Title, _
                                 MessageBoxButtons.OK, MessageBoxIcon.Error)
+                If Settings.KeepOnTop Then Me.TopMost = True
                 Exit Sub
             End If
 
@@ -460,6 +469,7 @@ Partial Public Class iRadioMain
         End If
 
         If StationEditDialog.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
+            If Settings.KeepOnTop Then Me.TopMost = True
             Exit Sub
         End If
 
@@ -472,6 +482,7 @@ Partial Public Class iRadioMain
         If newStationName = "" Then
             MessageBox.Show("""频道名称"" 字段是必须的,不能为空. 没有增加任何新频道.", My.Application.Info.Title, _
                             MessageBoxButtons.OK, MessageBoxIcon.Error)
+            If Settings.KeepOnTop Then Me.TopMost = True
             Exit Sub
         End If
         If newStationLocation = "" Then
@@ -492,6 +503,7 @@ Partial Public Class iRadioMain
         If newStationUrl = "" Then
             MessageBox.Show("""链接URL"" 字段是必须的,不能为空. 没有增加任何新频道.", My.Application.Info.Title, _
                             MessageBoxButtons.OK, MessageBoxIcon.Error)
+            If Settings.KeepOnTop Then Me.TopMost = True
             Exit Sub
         End If
 

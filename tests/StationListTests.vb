@@ -128,6 +128,19 @@ Public Class StationListTests
                    Assert.Equal("(StationList)全球电台", Comment("WorldRadio\世界电台.xml"))
                    Assert.Equal({"BBC|英国|MP3|http://bbc.example|file:///tmp/b.mp3"}, Stations(Path.Combine(DataFolder, "WorldRadio\世界电台.xml")))
                    Assert.Equal({"世界电台|全球电台"}, Rows(main.lvwWorldRadio))
+
+                   ' Spaces alone rename nothing; declining to replace another list keeps both.
+                   Ui.Pump(100)
+                   SelectRow(main.lvwWorldRadio, 0)
+                   Ui.Expect(Dialog(" 世界电台 ", "全球电台"))
+                   main.mnuEditStationList.PerformClick()
+                   WriteList("WorldRadio\其他.xml", "其他")
+                   Ui.Pump(100)
+                   SelectRow(main.lvwWorldRadio, 0)
+                   Ui.Expect(Dialog("其他", "全球电台"), Ui.Reply(DialogResult.No))
+                   main.mnuEditStationList.PerformClick()
+                   Assert.Equal({"BBC|英国|MP3|http://bbc.example|file:///tmp/b.mp3"}, Stations(Path.Combine(DataFolder, "WorldRadio\世界电台.xml")))
+                   Assert.Empty(Stations(Path.Combine(DataFolder, "WorldRadio\其他.xml")))
                End Sub)
     End Sub
 
