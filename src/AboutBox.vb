@@ -13,7 +13,7 @@ Public NotInheritable Class AboutBox
             Dim MSInfo As New ProcessStartInfo("msinfo32.exe")
             MSInfo.WindowStyle = ProcessWindowStyle.Normal
             Process.Start(MSInfo)
-        Catch ex As FileNotFoundException
+        Catch ex As System.ComponentModel.Win32Exception
             MessageBox.Show("Microsoft System Informtion cannot be found.", AssemblyTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub

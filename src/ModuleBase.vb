@@ -308,9 +308,12 @@ Public Module ModuleBase
                 Dim regkey As Microsoft.Win32.RegistryKey
                 regkey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(RegPath, True)
                 ' With throwOnMissingValue set to True, disabling when no entry exists throws and
-                ' goes to the error path.
-                regkey.DeleteValue(My.Application.Info.Title, True)
-                regkey.Close()
+                ' goes to the error path, after the key is closed.
+                Try
+                    regkey.DeleteValue(My.Application.Info.Title, True)
+                Finally
+                    regkey.Close()
+                End Try
             End If
         Catch ex As Exception
             ' TopMost is cleared first so the error box is not hidden behind the main window.
@@ -338,15 +341,15 @@ Public Module ModuleBase
                 Dim Gigabit As Double
                 Gigabit = bits / 1000000000
                 Return FormatNumber(Gigabit, 1) & " G bits/second"
-            Case 1048576 To 1073741823
+            Case Is >= 1048576
                 Dim Megabit As Double
                 Megabit = bits / 1000000
                 Return FormatNumber(Megabit, 1) & " M bits/second"
-            Case 1024 To 1048575
+            Case Is >= 1024
                 Dim Kilobit As Double
                 Kilobit = bits / 1000
                 Return FormatNumber(Kilobit, 1) & " K bits/second"
-            Case 0 To 1023
+            Case Is >= 0
                 Dim bit As Double
                 bit = bits
                 Return FormatNumber(bit, 0) & " bits/second"

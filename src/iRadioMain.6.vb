@@ -18,9 +18,9 @@ Partial Public Class iRadioMain
         If StatisticsForm.Visible = True Then
             NetworkInfo.Url = Player.URL
             NetworkInfo.SourceUrl = Player.currentMedia.sourceURL
-            NetworkInfo.BitRate = FormatBits(Player.network.bandWidth)
+            NetworkInfo.BitRate = FormatBits(Player.network.bitRate)
             NetworkInfo.MaximumBitRate = FormatBits(Player.network.maxBitRate)
-            NetworkInfo.Bandwidth = FormatBits(Player.network.bitRate)
+            NetworkInfo.Bandwidth = FormatBits(Player.network.bandWidth)
             NetworkInfo.MaximumBandwidth = FormatBits(Player.network.maxBandwidth)
             NetworkInfo.ReceivedPackets = FormatNumber(Player.network.receivedPackets, 0)
             NetworkInfo.LostPackets = FormatNumber(Player.network.lostPackets, 0)

@@ -13,7 +13,7 @@ Partial Public Class iRadioMain
 
     ''' <summary>
     ''' Loads cover art for the current station. Checks the first four characters of
-    ''' StationInfo.CoverArt, so a value of one to three characters throws past these handlers.
+    ''' StationInfo.CoverArt, or all of a shorter value.
     ''' </summary>
     Private Sub DownloadImage()
 
@@ -26,14 +26,14 @@ Partial Public Class iRadioMain
         If tempCoverArt <> String.Empty Then
 
             Try
-                If StationInfo.CoverArt.Substring(0, 4) = String.Empty Then
+                If Strings.Left(StationInfo.CoverArt, 4) = String.Empty Then
 
                     If File.Exists(defaultCoverArt) Then
 
 
                     End If
 
-                ElseIf StationInfo.CoverArt.Substring(0, 4) <> "http" Then
+                ElseIf Strings.Left(StationInfo.CoverArt, 4) <> "http" Then
 
                     ' With no station selected, the labels are refreshed instead of building an
                     ' address.
@@ -49,7 +49,7 @@ Partial Public Class iRadioMain
 
                     End If
 
-                ElseIf StationInfo.CoverArt.Substring(0, 4) = "http" Then
+                ElseIf Strings.Left(StationInfo.CoverArt, 4) = "http" Then
 
                 End If
 
