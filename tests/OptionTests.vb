@@ -1,6 +1,6 @@
 Imports Microsoft.Win32
 
-''' <summary>Jobs 17 to 20 and 29: skins, opacity, options, centring and reset, auto-run boxes.</summary>
+''' <summary>Skins, opacity, options, centring and reset, auto-run boxes.</summary>
 Public Class OptionTests
     Inherits WindowTest
 

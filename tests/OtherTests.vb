@@ -1,7 +1,7 @@
 Imports Microsoft.VisualBasic.ApplicationServices
 Imports Microsoft.VisualBasic.Devices
 
-''' <summary>Jobs 16, 22, 24, 25, 27 and 28: about, favourites and history, sorting, web pages, exit, network.</summary>
+''' <summary>About, favourites and history, sorting, web pages, exit, network.</summary>
 Public Class OtherTests
     Inherits WindowTest
 

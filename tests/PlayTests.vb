@@ -1,4 +1,4 @@
-''' <summary>Jobs 10 to 12: playing a station from the list, a URL, and the presets.</summary>
+''' <summary>Playing a station from the list, a URL, and the presets.</summary>
 Public Class PlayTests
     Inherits WindowTest
 

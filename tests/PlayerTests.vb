@@ -1,4 +1,4 @@
-''' <summary>Jobs 13, 14, 15, 21 and 23: the transport, volume, statistics, tray and player events.</summary>
+''' <summary>The transport, volume, statistics, tray and player events.</summary>
 Public Class PlayerTests
     Inherits WindowTest
 

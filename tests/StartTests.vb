@@ -1,7 +1,7 @@
 Imports System.Collections.ObjectModel
 Imports Microsoft.VisualBasic.ApplicationServices
 
-''' <summary>Job 1: the start, with the saved options.</summary>
+''' <summary>The start, with the saved options.</summary>
 Public Class StartTests
     Inherits WindowTest
 

@@ -1,4 +1,4 @@
-''' <summary>Jobs 2 to 6: the category tabs and their station lists.</summary>
+''' <summary>The category tabs and their station lists.</summary>
 Public Class StationListTests
     Inherits WindowTest
 

@@ -1,4 +1,4 @@
-''' <summary>Jobs 7 to 9: the stations of the selected list (网络电台 in ChinaRadio, as shipped).</summary>
+''' <summary>The stations of the selected list (网络电台 in ChinaRadio, as shipped).</summary>
 Public Class StationTests
     Inherits WindowTest
 
