@@ -148,13 +148,13 @@ Partial Public Class iRadioMain
         ' The name is captured once, so the name shown in the confirmation is the same one passed
         ' to DeleteStation.
         Dim selectedName As String = mSelectedName
-        Dim message As DialogResult
+        Dim answer As DialogResult
         If suppressConfirmation = False Then
-            message = MessageBox.Show("频道 """ & selectedName & """ 将被彻底删除,是否确认?", My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
+            answer = MessageBox.Show("频道 """ & selectedName & """ 将被彻底删除,是否确认?", My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
         Else
-            message = DialogResult.Yes
+            answer = DialogResult.Yes
         End If
-        If message = DialogResult.Yes Then
+        If answer = DialogResult.Yes Then
             ' The path is the app data folder, then the selected folder, then the station list
             ' name. For example, folder "ChinaRadio" and list "News" give ...\ChinaRadio\News.xml.
             Dim xmlFile As String = gAppDataFolder & "\" & Settings.SelectedFolder & "\" & Settings.StationList & ".xml"

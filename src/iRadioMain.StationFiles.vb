@@ -128,22 +128,22 @@ Partial Public Class iRadioMain
     Private Shared Function GetStationListComment(ByVal filePath As String) As String
         Dim comment As String = ""
         Dim s As StreamReader
-        Dim nowReader As XmlReader = Nothing
+        Dim reader As XmlReader = Nothing
         Try
             s = New StreamReader(filePath, System.Text.Encoding.UTF8)
             ' Load the reader with the data file.
             ' Closing the reader, in Finally too, closes the file.
-            nowReader = XmlReader.Create(s, New XmlReaderSettings With {.CloseInput = True})
+            reader = XmlReader.Create(s, New XmlReaderSettings With {.CloseInput = True})
             ' Parse the file up to the first node of type Comment.
-            While nowReader.Read()
-                If nowReader.NodeType = XmlNodeType.Comment Then
+            While reader.Read()
+                If reader.NodeType = XmlNodeType.Comment Then
                     ' Contains and Replace are String methods, so unlike the = comparisons in this
                     ' file they ignore Option Compare Text and match the marker case-sensitively.
-                    If nowReader.Value.ToString.Contains("(StationList)") Then
+                    If reader.Value.ToString.Contains("(StationList)") Then
                         ' Strips the marker that SetStationListComment adds, so a stored
                         ' "(StationList)My stations" comes back as "My stations". Every occurrence
                         ' is removed, not just the leading one.
-                        comment = nowReader.Value.ToString.Replace("(StationList)", "")
+                        comment = reader.Value.ToString.Replace("(StationList)", "")
                     Else
                         comment = ""
                     End If
@@ -153,7 +153,7 @@ Partial Public Class iRadioMain
                 End If
             End While
             s.Close()
-            nowReader.Close()
+            reader.Close()
             Return comment
         Catch ex As FileNotFoundException
             If My.Forms.iRadioMain.TopMost = True Then
@@ -200,8 +200,8 @@ Partial Public Class iRadioMain
                 MessageBoxIcon.Error)
             Return ""
         Finally
-            If Not nowReader Is Nothing Then
-                nowReader.Close()
+            If Not reader Is Nothing Then
+                reader.Close()
             End If
         End Try
     End Function

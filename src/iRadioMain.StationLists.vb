@@ -214,13 +214,13 @@ Partial Public Class iRadioMain
                 lvw = lvwWorldTV
         End Select
         Dim stationList As String
-        Dim stationListLogo As String
+        Dim stationListFile As String
         Dim stationListComment As String
         If lvw.SelectedItems.Count > 0 Then
             stationList = lvw.SelectedItems.Item(0).Text
             stationListComment = lvw.SelectedItems.Item(0).SubItems(1).Text
             ' This is the full path of the selected list's XML file.
-            stationListLogo = gAppDataFolder & "\" & Settings.SelectedFolder & "\" & stationList & ".xml"
+            stationListFile = gAppDataFolder & "\" & Settings.SelectedFolder & "\" & stationList & ".xml"
             gStationName.Clear()
             gStationLocation.Clear()
             gStationFormat.Clear()
@@ -228,7 +228,7 @@ Partial Public Class iRadioMain
             gStationUri.Clear()
             ' The station tab is captioned with the list's comment, not its file name.
             tabStationList.Text = stationListComment
-            ReadXml(stationListLogo)
+            ReadXml(stationListFile)
             PopulateStationListView(Settings.SelectedFolder)
             TabControl.SelectedTab = tabStationList
             ' The list name is kept both in the runtime settings and in the persisted settings.
@@ -346,7 +346,7 @@ Partial Public Class iRadioMain
         Return PixSize
     End Function
 
-    Private Sub mnuLvPlay_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStationLvPlay.Click
+    Private Sub mnuStationLvPlay_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStationLvPlay.Click
         ' Only a selection that passes validation is played and added to the history. Otherwise
         ' the click has no effect.
         If ValidateSelectedInfo() Then
@@ -357,11 +357,11 @@ Partial Public Class iRadioMain
         End If
     End Sub
 
-    Private Sub mnuDeleteStation_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStationDeleteStation.Click
+    Private Sub mnuStationDeleteStation_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStationDeleteStation.Click
         DeleteSelectedStation(False)
     End Sub
 
-    Private Sub mnuEditStation_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStationEditStation.Click
+    Private Sub mnuStationEditStation_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStationEditStation.Click
         Try
 
             Dim stationName As String
@@ -551,13 +551,13 @@ Partial Public Class iRadioMain
                             ' "Station1Location", "Station1Format", "Station1Website" and
                             ' "Station1Uri", so all five must exist in the settings for each
                             ' button.
-                            Dim listName As String = rbtStation.Name.Substring(3)
+                            Dim settingsPrefix As String = rbtStation.Name.Substring(3)
 
-                            My.Settings.PropertyValues(listName & "Name").PropertyValue = mSelectedName
-                            My.Settings.PropertyValues(listName & "Location").PropertyValue = mSelectedLocation
-                            My.Settings.PropertyValues(listName & "Format").PropertyValue = mSelectedFormat
-                            My.Settings.PropertyValues(listName & "Website").PropertyValue = mSelectedWebsite
-                            My.Settings.PropertyValues(listName & "Uri").PropertyValue = mSelectedUri
+                            My.Settings.PropertyValues(settingsPrefix & "Name").PropertyValue = mSelectedName
+                            My.Settings.PropertyValues(settingsPrefix & "Location").PropertyValue = mSelectedLocation
+                            My.Settings.PropertyValues(settingsPrefix & "Format").PropertyValue = mSelectedFormat
+                            My.Settings.PropertyValues(settingsPrefix & "Website").PropertyValue = mSelectedWebsite
+                            My.Settings.PropertyValues(settingsPrefix & "Uri").PropertyValue = mSelectedUri
                             ' The preset is saved before SetStations runs, so the buttons are
                             ' refreshed from the stored values.
                             My.Settings.Save()

@@ -16,34 +16,34 @@ Namespace My
         ''' is still loading.
         ''' </summary>
         Private Sub MyApplication_Startup(ByVal sender As System.Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.StartupEventArgs) Handles Me.Startup
-            Dim SS As New SplashScreen
+            Dim splash As New SplashScreen
 
             If My.Settings.DisplaySplashScreen = True Then 'Check if splash screen displayed is set to yes.
                 Select Case My.Settings.Color
                     Case "Blue"
-                        SS.BackgroundImage = My.Resources.BlueButtonSplashScreen
+                        splash.BackgroundImage = My.Resources.BlueButtonSplashScreen
                     Case "Yellow"
-                        SS.BackgroundImage = My.Resources.YellowButtonSplashScreen
+                        splash.BackgroundImage = My.Resources.YellowButtonSplashScreen
                     Case "Fuchsia"
-                        SS.BackgroundImage = My.Resources.FuchsiaButtonSplashScreen
+                        splash.BackgroundImage = My.Resources.FuchsiaButtonSplashScreen
                     Case "Gray"
-                        SS.BackgroundImage = My.Resources.GrayButtonSplashScreen
+                        splash.BackgroundImage = My.Resources.GrayButtonSplashScreen
                     Case "Green"
-                        SS.BackgroundImage = My.Resources.GreenButtonSplashScreen
+                        splash.BackgroundImage = My.Resources.GreenButtonSplashScreen
                     Case "Orange"
-                        SS.BackgroundImage = My.Resources.OrangeButtonSplashScreen
+                        splash.BackgroundImage = My.Resources.OrangeButtonSplashScreen
                     Case "Red"
-                        SS.BackgroundImage = My.Resources.RedButtonSplashScreen
+                        splash.BackgroundImage = My.Resources.RedButtonSplashScreen
                     Case "Teal"
-                        SS.BackgroundImage = My.Resources.TealButtonSplashScreen
+                        splash.BackgroundImage = My.Resources.TealButtonSplashScreen
                     ' Any colour not listed above, including an empty setting, falls back to the
                     ' gray image.
                     Case Else
-                        SS.BackgroundImage = My.Resources.GrayButtonSplashScreen
+                        splash.BackgroundImage = My.Resources.GrayButtonSplashScreen
                 End Select
                 ' Show is non-modal, so startup carries on and the main form opens while the
                 ' splash is up.
-                SS.Show() 'Show splash screen, based on the users theme color option.
+                splash.Show() 'Show splash screen, based on the users theme color option.
             End If
         End Sub
     End Class
