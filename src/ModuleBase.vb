@@ -128,7 +128,7 @@ Public Module ModuleBase
     ''' Form.Opacity is a fraction from 0 to 1, as the opacity menu items store it.
     ''' </summary>
     Friend Sub SetOpacity(ByRef form As Form, ByVal Opacity As Double)
-        form.Opacity = Val(Opacity)
+        form.Opacity = Opacity
 
     End Sub
 
@@ -338,21 +338,13 @@ Public Module ModuleBase
         Select Case bits
             ' Cases are tested in order, so 1000000000 to 1073741823 is reported in G here, not M.
             Case Is >= 1000000000
-                Dim Gigabit As Double
-                Gigabit = bits / 1000000000
-                Return FormatNumber(Gigabit, 1) & " G bits/second"
+                Return FormatNumber(bits / 1000000000, 1) & " G bits/second"
             Case Is >= 1048576
-                Dim Megabit As Double
-                Megabit = bits / 1000000
-                Return FormatNumber(Megabit, 1) & " M bits/second"
+                Return FormatNumber(bits / 1000000, 1) & " M bits/second"
             Case Is >= 1024
-                Dim Kilobit As Double
-                Kilobit = bits / 1000
-                Return FormatNumber(Kilobit, 1) & " K bits/second"
+                Return FormatNumber(bits / 1000, 1) & " K bits/second"
             Case Is >= 0
-                Dim bit As Double
-                bit = bits
-                Return FormatNumber(bit, 0) & " bits/second"
+                Return FormatNumber(bits, 0) & " bits/second"
             ' Negative values return an empty string.
             Case Else
                 Return ""

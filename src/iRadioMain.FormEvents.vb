@@ -476,10 +476,6 @@ Partial Public Class iRadioMain
             CBoxH.Text = Now.Hour()
             CBoxM.Text = Now.Minute()
 
-            Dim NowFlag As String = "ASC"
-            Dim NowType As String = "名称"
-            Dim NowPage As Integer = 0
-
             ' Sends the bracketed list of adapter addresses from LocalMac as the query value.
             WebBrowser2.Navigate("http://www.radio-portal.example/app/app_client/postiradio.php?mac=" & Me.LocalMac)
             WebBrowserAD.Navigate("http://www.vendor.example/app/iradio/ad.php")

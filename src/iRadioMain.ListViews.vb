@@ -13,10 +13,6 @@ Imports System.Management
 Partial Public Class iRadioMain
     Inherits System.Windows.Forms.Form
 
-#Region " Windows Forms Designer Generated Code "
-
-#End Region
-
     ' Each time the user clicks a row in the stations list, populate the selected station variables.
     Private Sub lvwChannelList_ItemSelectionChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ListViewItemSelectionChangedEventArgs) Handles lvwChannelList.ItemSelectionChanged
         Try

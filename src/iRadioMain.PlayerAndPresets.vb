@@ -17,14 +17,6 @@ Partial Public Class iRadioMain
 
     Inherits System.Windows.Forms.Form
 
-#Region "Variables"
-
-#End Region
-
-#Region "Windows Designer Variables"
-
-#End Region
-
 #Region "Methods"
 
     ''' <summary>

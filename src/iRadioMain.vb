@@ -256,7 +256,6 @@ Partial Public Class iRadioMain
 
     Dim NetworkInfo As NetworkInfoTemplate
     Dim StationInfo As StationInfoTemplate
-    Dim i As Short
 
     ''' <summary>
     ''' As a Short the countdown cannot exceed 32767.
